@@ -5,7 +5,7 @@ Public Class FormUvod
 
     Private Sub FormUvod_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
-            If fceKontrolaAktualizace("http://203.0.113.10:3380/SeltaLio.exe") Then
+            If fceKontrolaAktualizace(My.Settings.AdresaAktualizace) Then
                 Process.Start(KorenovaSlozka & "\SeltaLioAktualizace.exe")
                 End
                 Me.Dispose()

@@ -11,7 +11,7 @@ Module ModuleGlobal
     Public ReadOnly JazykCZ As New System.Resources.ResourceManager("SeltaLio.jazyk-cz", Assembly.GetExecutingAssembly())
     Public PrelozitDoCZ As Boolean = False 'default je EN verze
     Public SharePointURL As String = "https://company.sharepoint.example/sites/INTERNAL"
-    Public KorenovaSlozka As String = "C:\SeltaLio"
+    Public KorenovaSlozka As String = My.Settings.KorenovaSlozka
     Public strSlozkaObrazku As String = KorenovaSlozka & "\ICO"
 
     Public SharepointContext As ClientContext
@@ -163,7 +163,7 @@ Module ModuleGlobal
     End Function
     Public Function fceStahnoutObrazek(ByVal strCisloSortimentu As String, ByVal strVelikost As String, ByVal strSlozkaObrazku As String) As String
         Try
-            Dim strURL As String = "http://media.company.example/" & strVelikost & "/mid-" & Replace(strCisloSortimentu, " ", "") & ".jpg"
+            Dim strURL As String = My.Settings.AdresaObrazku & strVelikost & "/mid-" & Replace(strCisloSortimentu, " ", "") & ".jpg"
             Dim targetFile As String = strSlozkaObrazku & "\" & strCisloSortimentu & If(strVelikost = "ico", "", strVelikost) & ".jpg"
             If IO.File.Exists(targetFile) Then
                 GoTo Hotovo
@@ -196,7 +196,7 @@ Module ModuleGlobal
 Hotovo:
             fceStahnoutObrazek = targetFile
         Catch ex As Exception
-            MsgBox(ex.Message & vbCrLf & strCisloSortimentu & vbCrLf & "http://media.company.example/" & strVelikost & "/mid-" & strCisloSortimentu & ".jpg", vbCritical + vbOKOnly, "Chyba - fceStahnoutObrazek")
+            MsgBox(ex.Message & vbCrLf & strCisloSortimentu & vbCrLf & My.Settings.AdresaObrazku & strVelikost & "/mid-" & strCisloSortimentu & ".jpg", vbCritical + vbOKOnly, "Chyba - fceStahnoutObrazek")
             GoTo Konec
         End Try
 Konec:

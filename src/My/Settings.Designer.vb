@@ -43,6 +43,33 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("C:\SeltaLio")>  _
+        Public ReadOnly Property KorenovaSlozka() As String
+            Get
+                Return CType(Me("KorenovaSlozka"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://203.0.113.10:3380/SeltaLio.exe")>  _
+        Public ReadOnly Property AdresaAktualizace() As String
+            Get
+                Return CType(Me("AdresaAktualizace"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://media.company.example/")>  _
+        Public ReadOnly Property AdresaObrazku() As String
+            Get
+                Return CType(Me("AdresaObrazku"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
