@@ -18,7 +18,7 @@ case "${1:-build}" in
     # the runner sits beside the program so that Application.StartupPath holds its templates
     bin="$here/tests/bin/Release/net48"
     cp "$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')"xunit.runner.console/2.9.3/tools/net472/* "$bin/"
-    xvfb-run -a -s "-screen 0 1280x1024x24" mono "$bin/xunit.console.exe" "$bin/SeltaLio.Tests.dll" -noappdomain -parallel none "${@:2}" ;;
+    xvfb-run -a -s "-screen 0 1280x1024x24" mono "$bin/xunit.console.exe" "$bin/SeltaLio.Tests.exe" -noappdomain -parallel none "${@:2}" ;;
   run)
     build src/SeltaLio.vbproj
     run=${SELTALIO_RUN:-/tmp/seltalio}
@@ -27,8 +27,7 @@ case "${1:-build}" in
     cp -r "$here/stubs/store" "$run/store"
     cp "$here/stubs/store/SeltaLio.ini" "$run/root/"
     # update server: the published SeltaLio.exe and its updater, older than the installed one
-    cp "$run/root/SeltaLio.exe" "$run/update/SeltaLio.exe"
-    cp "$run/root/SeltaLio.exe" "$run/update/SeltaLioAktualizace.exe"
+    cp "$here/stubs/update/"* "$run/update/"
     touch -d 2020-01-01 "$run/update/"*
     sed -e "s|C:\\\\SeltaLio|$run/root|" -e "s|http://203.0.113.10:3380/|http://127.0.0.1:8081/|" \
         -e "s|http://media.company.example/|http://127.0.0.1:8082/|" "$here/src/App.config" > "$run/root/SeltaLio.exe.config"

@@ -36,7 +36,7 @@ Public Class FormFaktury
                 objListItem("notes") = row.Cells(5).Value
                 ' An empty date cell leaves the stored date unchanged, but notes are always
                 ' overwritten, even with empty text.
-                If row.Cells(6).Value <> "" Then objListItem("Will_be_Paid_DATE") = CDate(row.Cells(6).Value)
+                If row.Cells(6).Value <> "" Then objListItem("Will_be_Paid_DATE") = Date.ParseExact(row.Cells(6).Value, {"dd.MM.yyyy", "d"}, Globalization.CultureInfo.CurrentCulture, Globalization.DateTimeStyles.None)
                 objListItem.Update()
                 ' Each row is committed on its own, so an error stops the loop with the earlier
                 ' rows already saved.
@@ -75,7 +75,8 @@ Public Class FormFaktury
         End If
     End Sub
     Private Sub DateTimePickerChange(sender As Object, e As EventArgs)
-        ' The cell holds the short-date text, which CDate parses when saving.
+        ' The cell holds the short-date text of the current culture; saving parses it, or the
+        ' dd.MM.yyyy text that the grid is loaded with.
         DGInvoices.CurrentCell.Value = DateTimePicker1.Text.ToString()
     End Sub
     Private Sub DateTimePickerClose(sender As Object, e As EventArgs)

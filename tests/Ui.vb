@@ -9,6 +9,7 @@ Imports SeltaLio
 ''' </summary>
 Friend Module Ui
     Private host As Control
+    Private failure As Exception
     Private ReadOnly handled As New HashSet(Of Form)
 
     ''' <summary>Texts of the message boxes answered, in order.</summary>
@@ -17,9 +18,12 @@ Friend Module Ui
     Public ReadOnly Answers As New Queue(Of Object)
     ''' <summary>Called on the UI thread for each other modal form; True when it was handled.</summary>
     Public OnDialog As Func(Of Form, Boolean)
+    ''' <summary>Prints each message box text (for the child process of Program.Main).</summary>
+    Public Echo As Boolean
 
     Public ReadOnly RepoDir As String = FindRepo()
     Public Root As String
+    Private noUpdate As String
     Public StoreDir As String
 
     Private Function FindRepo() As String
@@ -30,17 +34,33 @@ Friend Module Ui
         Return d
     End Function
 
-    ''' <summary>Runs the action on the UI thread and rethrows what it throws.</summary>
+    ''' <summary>
+    ''' Runs the action on the UI thread and rethrows what it or a dialog handler throws. After two
+    ''' minutes the open dialogs are closed and the run fails.
+    ''' </summary>
     Sub Run(action As Action)
         If host Is Nothing Then StartUiThread()
-        Dim failure As Exception = Nothing
-        host.Invoke(Sub()
-                        Try
-                            action()
-                        Catch ex As Exception
-                            failure = ex
-                        End Try
-                    End Sub)
+        failure = Nothing
+        Dim done As New ManualResetEventSlim
+        host.BeginInvoke(Sub()
+                             Try
+                                 action()
+                             Catch ex As Exception
+                                 If failure Is Nothing Then failure = ex
+                             Finally
+                                 done.Set()
+                             End Try
+                         End Sub)
+        If Not done.Wait(TimeSpan.FromMinutes(2)) Then
+            Dim open = String.Join(", ", Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name & " " & f.Text))
+            host.BeginInvoke(Sub()
+                                 For Each f As Form In New ArrayList(Application.OpenForms)
+                                     If f.Modal Then f.Close()
+                                 Next
+                             End Sub)
+            done.Wait(TimeSpan.FromSeconds(30))
+            Throw New TimeoutException("Still open: " & open)
+        End If
         If failure IsNot Nothing Then Throw New TargetInvocationException(failure)
     End Sub
 
@@ -74,6 +94,7 @@ Friend Module Ui
             If text IsNot Nothing Then
                 handled.Add(f)
                 Messages.Add(text)
+                If Echo Then Console.WriteLine(text)
                 Dim buttons = CType(f.GetType().GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), MessageBoxButtons)
                 Dim answer = If(Answers.Count > 0 AndAlso TypeOf Answers.Peek() Is DialogResult, CType(Answers.Dequeue(), DialogResult),
                                 If(buttons = MessageBoxButtons.YesNo OrElse buttons = MessageBoxButtons.YesNoCancel, DialogResult.Yes, DialogResult.OK))
@@ -85,10 +106,52 @@ Friend Module Ui
             ElseIf OnDialog IsNot Nothing Then
                 handled.Add(f)
                 Dim dialog = f
-                host.BeginInvoke(Sub() If Not OnDialog(dialog) Then handled.Remove(dialog))
+                host.BeginInvoke(Sub()
+                                     Try
+                                         If Not OnDialog(dialog) Then handled.Remove(dialog)
+                                     Catch ex As Exception
+                                         If failure Is Nothing Then failure = ex
+                                         dialog.Close()
+                                     End Try
+                                 End Sub)
             End If
         Next
     End Sub
+
+    ''' <summary>FormUvod as the application framework creates it, shown.</summary>
+    Function StartProgram() As FormUvod
+        Dim app As New Global.SeltaLio.My.MyApplication()
+        Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
+        GetType(ApplicationServices.WindowsFormsApplicationBase).GetMethod("OnCreateMainForm", flags).Invoke(app, Nothing)
+        Dim main = CType(GetType(ApplicationServices.WindowsFormsApplicationBase).GetProperty("MainForm", flags).GetValue(app), FormUvod)
+        main.Show()
+        Application.DoEvents()
+        Return main
+    End Function
+
+    ''' <summary>Picks a file in an open-file dialog and confirms it.</summary>
+    Function ChooseFile(dialog As Form, file As String) As Boolean
+        If Not dialog.GetType().FullName.Contains("CommonDialog") Then Return False
+        dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.Text.StartsWith("*")).Text = file
+        dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Runs Program.Main in a child process (for the jobs that end the program): FormUvod starts in
+    ''' the current root folder and the named button is clicked. Gives the exit code and the output.
+    ''' </summary>
+    Function RunChild(button As String) As (ExitCode As Integer, Output As String)
+        Dim start As New ProcessStartInfo("mono", $"""{Assembly.GetExecutingAssembly().Location}"" {button}") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True}
+        start.EnvironmentVariables("SELTALIO_ROOT") = Root
+        start.EnvironmentVariables("SELTALIO_UPDATE") = Global.SeltaLio.My.MySettings.Default.AdresaAktualizace
+        Using p = Process.Start(start)
+            Dim output = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return (p.ExitCode, output)
+        End Using
+    End Function
 
     ''' <summary>
     ''' A new root folder (with the given files of the sample store copied in), a fresh copy of the
@@ -98,6 +161,10 @@ Friend Module Ui
         Run(Sub()
                 For Each f As Form In New ArrayList(Application.OpenForms)
                     f.Dispose()
+                Next
+                Dim forms = Global.SeltaLio.My.MyProject.Forms
+                For Each p In forms.GetType().GetProperties()
+                    p.SetValue(forms, Nothing)
                 Next
             End Sub)
         handled.Clear() : Messages.Clear() : Answers.Clear() : OnDialog = Nothing
@@ -110,6 +177,17 @@ Friend Module Ui
             IO.File.Copy(Path.Combine(StoreDir, name), Path.Combine(Root, name))
         Next
         Environment.SetEnvironmentVariable("SHAREPOINT_STORE", StoreDir)
+        IO.File.WriteAllText(Path.Combine(Root, "SeltaLio.exe"), "installed")
+        If noUpdate Is Nothing Then
+            ' The update check leaves its response open; each test starts the program once more.
+            Net.ServicePointManager.DefaultConnectionLimit = 1000
+            Dim folder = Path.Combine(temp, "..", "no-update")
+            Directory.CreateDirectory(folder)
+            IO.File.WriteAllText(Path.Combine(folder, "SeltaLio.exe"), "published")
+            IO.File.SetLastWriteTime(Path.Combine(folder, "SeltaLio.exe"), Now.AddYears(-1))
+            noUpdate = Serve(folder) & "SeltaLio.exe"
+        End If
+        Setting("AdresaAktualizace", noUpdate)
         KorenovaSlozka = Root
         strSlozkaObrazku = Root & "\ICO"
         Directory.CreateDirectory(strSlozkaObrazku)
