@@ -25,7 +25,7 @@ case "${1:-build}" in
     rm -rf "$run" && mkdir -p "$run/root" "$run/update"
     cp -r "$here/src/bin/Release/net48/." "$run/root/"
     cp -r "$here/stubs/store" "$run/store"
-    cp "$here/stubs/store/SeltaLio.ini" "$run/root/"
+    cp -r "$here/stubs/root/ORDERS" "$here/stubs/root/INI" "$here/stubs/root/SeltaLio.ini" "$run/root/"
     # update server: the published SeltaLio.exe and its updater, older than the installed one
     cp "$here/stubs/update/"* "$run/update/"
     touch -d 2020-01-01 "$run/update/"*

@@ -120,8 +120,9 @@ Public Class FormDealer
             ' selection made".
             strDealerINI = KorenovaSlozka & "\INI\" & ComboBoxSablony.Text
             If strDealerKlic = "9999" Then FormOrderUpload.CheckBoxCheckAvailability.Visible = True
-            ' Hide does not raise Closing, so the checks above do not run on a successful load.
-            Me.Hide()
+            ' Close ends the dialog; Closing finds the partner selected and strDealerINI set, so it
+            ' only releases the form.
+            Me.Close()
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical + vbOKOnly, "ButtonVybrat_Click")
         End Try

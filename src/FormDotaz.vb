@@ -14,12 +14,12 @@ Public Class FormDotaz
 
     Private Sub ButtonOK_Click(sender As Object, e As EventArgs) Handles ButtonOK.Click
         strVysledekDialogu = "email:" & Trim(TextBoxEmail.Text)
-        Dispose()
+        Close() : Dispose()
     End Sub
 
     Private Sub ButtonZpet_Click(sender As Object, e As EventArgs) Handles ButtonZpet.Click
         strVysledekDialogu = "ZPET"
-        Dispose()
+        Close() : Dispose()
     End Sub
 
 End Class

@@ -29,7 +29,7 @@ Public Class FormFaktury
         Dim objListItem As ListItem
 
         Try
-            If MsgBox(If(PrelozitDoCZ = True, "Aktualizovat informace k nezeaplaceným fakturám?", "Update informations about unpaid invoices?"), vbQuestion + vbYesNo, "SELTALIO") = vbNo Then Me.Dispose() : Exit Sub
+            If MsgBox(If(PrelozitDoCZ = True, "Aktualizovat informace k nezeaplaceným fakturám?", "Update informations about unpaid invoices?"), vbQuestion + vbYesNo, "SELTALIO") = vbNo Then Exit Sub
             spList = SharepointWeb.Lists.GetByTitle("B2B_unpaid_invoices")
             For Each row As DataGridViewRow In DGInvoices.Rows
                 objListItem = spList.GetItemById(row.Tag)
@@ -45,14 +45,15 @@ Public Class FormFaktury
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical, "ButtonAktualizovat_Click")
         Finally
-            ' The form closes whether saving succeeded or failed.
-            Me.Dispose()
+            ' The form closes whether saving succeeded or failed; Close ends the dialog so that
+            ' the forms it disabled are enabled again.
+            Me.Close() : Me.Dispose()
         End Try
     End Sub
 
     Private Sub ButtonStorno_Click(sender As Object, e As EventArgs) Handles ButtonPokracovat.Click
         Try
-            Me.Dispose()
+            Me.Close() : Me.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical, "ButtonStorno_Click")
         End Try

@@ -188,7 +188,7 @@ Partial Public Class FormOrderUpload
                     ComboBoxEAN.Text = "B"
                     ComboBoxPIECES.Text = "D"
 
-                    For i As Integer = 1 To 5
+                    For i As Integer = 1 To 6
                         Dim strNadpis = Mid(ABECEDA, i, 1)
                         DGdokumenty.Columns.Add(strNadpis, strNadpis)
                         DGdokumentyKOMISE.Columns.Add(strNadpis, If(i = 1, "KOMISE | ", "") & strNadpis)

@@ -97,10 +97,11 @@ Partial Public Class FormOrderUpload
                 strMnozstvi = DG.Rows(X).Cells(intPismeno2).Value
                 Select Case strTypVystupu
                     Case "VALID", "VALIDkomise", "VALIDnekomise"
-                        ' A row is written if its pieces cell contains "OK" or does not contain
-                        ' "available 0". So a partial-stock row such as "10 - available 4" is
-                        ' still included.
-                        If strMnozstvi.Contains("OK") Or Not strMnozstvi.Contains("available 0") Then
+                        ' A row is written if its pieces cell is not marked INVALID and contains
+                        ' "OK" or does not contain "available 0". So a partial-stock row such as
+                        ' "10 - available 4" is still included; INVALID rows go only to the
+                        ' invalid-items file.
+                        If Not strMnozstvi.Contains("INVALID") And (strMnozstvi.Contains("OK") Or Not strMnozstvi.Contains("available 0")) Then
                             intY += 1
                             If strMnozstvi.IndexOf(" - OK") = -1 Then
                                 ' This parses back the marker text that fceKontrola appends. " -

@@ -71,8 +71,8 @@ Public Class FormVyber
                     End Select
             End Select
             ' This is reached only on success. After an error the dialog stays open for another
-            ' try.
-            Dispose()
+            ' try. Close ends the dialog so that the forms it disabled are enabled again.
+            Close() : Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "ButtonVyber_Click")
         End Try

@@ -19,7 +19,7 @@ Friend Module Ui
     ''' <summary>Called on the UI thread for each other modal form; True when it was handled.</summary>
     Public OnDialog As Func(Of Form, Boolean)
     ''' <summary>Prints each message box text (for the child process of Program.Main).</summary>
-    Public Echo As Boolean
+    Public Echo As Boolean = Environment.GetEnvironmentVariable("SELTALIO_ECHO") IsNot Nothing
 
     Public ReadOnly RepoDir As String = FindRepo()
     Public Root As String
@@ -94,7 +94,7 @@ Friend Module Ui
             If text IsNot Nothing Then
                 handled.Add(f)
                 Messages.Add(text)
-                If Echo Then Console.WriteLine(text)
+                If Echo Then Console.WriteLine(f.Text & ": " & text)
                 Dim buttons = CType(f.GetType().GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), MessageBoxButtons)
                 Dim answer = If(Answers.Count > 0 AndAlso TypeOf Answers.Peek() Is DialogResult, CType(Answers.Dequeue(), DialogResult),
                                 If(buttons = MessageBoxButtons.YesNo OrElse buttons = MessageBoxButtons.YesNoCancel, DialogResult.Yes, DialogResult.OK))
@@ -103,7 +103,8 @@ Friend Module Ui
                 handled.Add(f)  ' an InputBox
                 f.Controls.OfType(Of TextBox)().First().Text = CStr(Answers.Dequeue())
                 f.DialogResult = DialogResult.OK
-            ElseIf OnDialog IsNot Nothing Then
+            ElseIf OnDialog IsNot Nothing AndAlso CBool(GetType(Form).GetField("shown_raised", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)) Then
+                ' only once Load has ended: the forms' loaders run Application.DoEvents
                 handled.Add(f)
                 Dim dialog = f
                 host.BeginInvoke(Sub()
@@ -154,7 +155,7 @@ Friend Module Ui
     End Function
 
     ''' <summary>
-    ''' A new root folder (with the given files of the sample store copied in), a fresh copy of the
+    ''' A new root folder (with the given files of the sample root folder copied in), a fresh copy of the
     ''' sample store, and the program's globals as a new start has them.
     ''' </summary>
     Sub NewRoot(ParamArray iniFiles As String())
@@ -174,7 +175,7 @@ Friend Module Ui
         Directory.CreateDirectory(Root)
         CopyFolder(Path.Combine(RepoDir, "stubs", "store"), StoreDir)
         For Each name In iniFiles
-            IO.File.Copy(Path.Combine(StoreDir, name), Path.Combine(Root, name))
+            IO.File.Copy(Path.Combine(RepoDir, "stubs", "root", name), Path.Combine(Root, name))
         Next
         Environment.SetEnvironmentVariable("SHAREPOINT_STORE", StoreDir)
         IO.File.WriteAllText(Path.Combine(Root, "SeltaLio.exe"), "installed")
