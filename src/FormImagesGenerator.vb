@@ -384,7 +384,7 @@ Public Class FormImagesGenerator
                             ' the image list entry, the item text and the item's image key.
                             strKlicObrazku = oListItem("FileLeafRef").ToString.Replace(".PNG", "")
                             strCestaObrazku = fceStahnoutObrazek(strKlicObrazku, "ico", strSlozkaObrazku)
-                            ImageListItems.Images.Add(strKlicObrazku, Image.FromFile(strCestaObrazku))
+                            ImageListItems.Images.Add(strKlicObrazku, Image.FromFile(IO.Path.GetFullPath(strCestaObrazku)))
                             subPridatSezonu(oListItem("Season"))
                             If Not TreeViewModel.Nodes.ContainsKey(oListItem("Model")(0)) Then
                                 TreeViewModel.Nodes.Add(oListItem("Model")(0), oListItem("Model")(0), 2, 2)

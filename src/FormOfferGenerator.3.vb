@@ -83,7 +83,7 @@ Partial Public Class FormOfferGenerator
                     workSheet.Cell("B" & CStr(cislo_radku)).Style.Alignment.Horizontal = XLAlignmentHorizontalValues.Left
                     workSheet.Row(cislo_radku).Style.Fill.BackgroundColor = XLColor.Lime
                     cislo_radku_obrazky = cislo_radku + 1
-                    Obrazek = Image.FromFile(radek.Cells(0).Tag)
+                    Obrazek = Image.FromFile(IO.Path.GetFullPath(radek.Cells(0).Tag))
                     workSheet.Row(cislo_radku_obrazky).Height = 40 'nastaveni vysky radku
                     ' Picture names must be unique in the sheet. The row number prefix keeps them
                     ' distinct when the same style appears twice.

@@ -149,7 +149,7 @@ Partial Public Class FormOfferGenerator
                     .Tag = Trim(curent_item("Title"))
                     ' Image.FromFile keeps the icon file open for as long as the image lives in
                     ' the cell.
-                    .Cells(0).Value = System.Drawing.Image.FromFile(strCestaObrazku)
+                    .Cells(0).Value = System.Drawing.Image.FromFile(IO.Path.GetFullPath(strCestaObrazku))
                     .Cells(0).Tag = strCestaObrazku
 
                     .Cells(6).Style.ForeColor = If(curent_item("CZ_BUY_BASIC") = curent_item("CZ_BUY_PROMO"), Color.Black, Color.Red)

@@ -228,6 +228,27 @@ Friend Module Ui
         Return $"http://127.0.0.1:{port}/"
     End Function
 
+    ''' <summary>
+    ''' Serves stubs/media as the product-image server, points the image-address setting and the
+    ''' store's photo links (written for the README start's port 8082) at it.
+    ''' </summary>
+    Sub MediaServer()
+        Dim address = Serve(Path.Combine(RepoDir, "stubs", "media"))
+        Setting("AdresaObrazku", address)
+        For Each list In Directory.GetFiles(StoreDir, "BRAND*.xml")
+            IO.File.WriteAllText(list, IO.File.ReadAllText(list).Replace("http://127.0.0.1:8082/", address))
+        Next
+    End Sub
+
+    ''' <summary>Lets the message loop run until the condition holds (at most a minute).</summary>
+    Sub WaitFor(condition As Func(Of Boolean))
+        Dim limit = Now.AddMinutes(1)
+        Do Until condition() OrElse Now > limit
+            Application.DoEvents()
+            Thread.Sleep(20)
+        Loop
+    End Sub
+
     ''' <summary>Points the program's setting at a value, as the start's config file does.</summary>
     Sub Setting(name As String, value As String)
         Global.SeltaLio.My.MySettings.Default(name) = value
