@@ -55,14 +55,16 @@ Public Class FormDealer
     End Sub
 
     Private Sub FormDealer_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
-        ' Closing without a loaded selection ends the generator and upload forms and returns to
-        ' FormUvod.
+        ' Closing without a loaded selection ends the generator, offer and upload forms and
+        ' returns to FormUvod.
         If strDealerINI Is Nothing Or DG_ZAKAZNICI_KOMPLET_AKTIVNI.SelectedRows.Count = 0 Then
             MsgBox((If(PrelozitDoCZ = True, "Není vybrán žádný partner", "No partner selected.") & vbCrLf & If(PrelozitDoCZ = True, "Nelze pokračovat.", "Cannot continue.")), vbInformation + vbOKOnly, "SELTALIO")
             FormOrderGenerator.Tag = "UKONCIT"
             FormOrderGenerator.Dispose()
             FormOrderUpload.Tag = "UKONCIT"
             FormOrderUpload.Dispose()
+            FormOfferGenerator.Tag = "UKONCIT"
+            FormOfferGenerator.Dispose()
             FormUvod.Show()
         End If
         ' Disposing the default instance means the next access to FormDealer creates a fresh form.

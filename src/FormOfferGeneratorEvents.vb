@@ -155,6 +155,46 @@ Partial Public Class FormOfferGenerator
 
     End Sub
 
+    Private Sub FormOfferGenerator_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' A Dealer.ini file switches on dealer mode, except in the demo version; the dealer picks
+        ' the partner first, and FormDealer sets Tag to "UKONCIT" when none was picked.
+        If System.IO.File.Exists(KorenovaSlozka & "\Dealer.ini") And Not DEMOVERZE Then
+            bolDealerVerze = True
+            If Not Directory.Exists(KorenovaSlozka & "\INI") Then Directory.CreateDirectory(KorenovaSlozka & "\INI")
+            FormDealer.ShowDialog()
+            If Me.Tag = "UKONCIT" Then
+                Me.Dispose()
+                Exit Sub
+            End If
+        End If
+        subNacistINI()
+    End Sub
+
+    Private Sub FormOfferGenerator_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        subNacistSeznam()
+        SplitContainerHlavni.Visible = True
+        SplitContainerListPlusDetail.Visible = True
+    End Sub
+
+    Private Sub FormOfferGenerator_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        MyBase.Dispose()
+        FormUvod.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Each selected catalogue row becomes a green offer row: picture (its ICO file in Tag), style,
+    ''' model name, description and the buying, promo and retail prices, with the item in Tag.
+    ''' </summary>
+    Private Sub ButtonAddToCart_Click(sender As Object, e As EventArgs) Handles ButtonAddToCart.Click
+        For Each r As DataGridViewRow In DGSeznamVyber.SelectedRows
+            With DGpolozky.Rows(DGpolozky.Rows.Add(r.Cells(0).Value, r.Cells(1).Value, r.Cells(2).Value, r.Cells(11).Value, Nothing, Nothing, r.Cells(5).Value, r.Cells(6).Value, r.Cells(7).Value))
+                .Cells(0).Tag = fceStahnoutObrazek(r.Cells(3).Value, "ico", strSlozkaObrazku)
+                .Tag = r.Cells(3).Value
+                .DefaultCellStyle.BackColor = Color.Green
+            End With
+        Next
+    End Sub
+
     Private Sub Tl1_Click(sender As Object, e As EventArgs) Handles tlCATEGORY.Click
         Me.PanelCategory.BringToFront()
         Call subNastavitTlacitkaFiltru(1)

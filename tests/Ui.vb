@@ -169,7 +169,7 @@ Friend Module Ui
                 Next
             End Sub)
         handled.Clear() : Messages.Clear() : Answers.Clear() : OnDialog = Nothing
-        Dim temp = Path.Combine(Path.GetTempPath(), "seltalio-tests", Guid.NewGuid().ToString("N"))
+        Dim temp = Path.Combine(Path.GetTempPath(), "seltaliotests", Guid.NewGuid().ToString("N"))
         Root = Path.Combine(temp, "root")
         StoreDir = Path.Combine(temp, "store")
         Directory.CreateDirectory(Root)
