@@ -4,6 +4,7 @@
 #   ./build.sh          build
 #   ./build.sh test     build and run all tests (under mono, in xvfb)
 #   ./build.sh run      start SeltaLio with the sample store and the update/image servers
+#   ./build.sh run dealer   the same in dealer mode (with the sample Dealer.ini)
 set -euo pipefail
 here=$(cd "$(dirname "$0")" && pwd)
 export MONO_IOMAP=all
@@ -26,6 +27,7 @@ case "${1:-build}" in
     cp -r "$here/src/bin/Release/net48/." "$run/root/"
     cp -r "$here/stubs/store" "$run/store"
     cp -r "$here/stubs/root/ORDERS" "$here/stubs/root/INI" "$here/stubs/root/SeltaLio.ini" "$run/root/"
+    if [ "${2:-}" = dealer ]; then cp "$here/stubs/root/Dealer.ini" "$run/root/"; fi
     # update server: the published SeltaLio.exe and its updater, older than the installed one
     cp "$here/stubs/update/"* "$run/update/"
     touch -d 2020-01-01 "$run/update/"*
@@ -37,5 +39,5 @@ case "${1:-build}" in
     export SHAREPOINT_STORE="$run/store"
     cd "$run/root"
     if [ -n "${DISPLAY:-}" ]; then mono SeltaLio.exe; else xvfb-run -a -s "-screen 0 1280x1024x24" mono SeltaLio.exe; fi ;;
-  *) echo "usage: $0 [build|test|run]" >&2; exit 2 ;;
+  *) echo "usage: $0 [build|test|run [dealer]]" >&2; exit 2 ;;
 esac
