@@ -133,6 +133,7 @@ Public Class OfferTests
                 Pick(form.TreeViewStyle, "XYZ-777")
                 Assert.Equal({"XYZ-777-05"}, Column(form.DGSeznamVyber, 3))
                 form.ToolStripButtonClearFilters.PerformClick()
+                form.TreeViewPromo.SelectedNode = form.TreeViewPromo.Nodes(0)
                 Assert.Equal(4, form.DGSeznamVyber.Rows.Count)
             End Sub)
     End Sub
