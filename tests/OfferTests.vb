@@ -23,10 +23,6 @@ Public Class OfferTests
         Return form
     End Function
 
-    Private Shared Function Column(grid As DataGridView, index As Integer) As String()
-        Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(index).Value)).ToArray()
-    End Function
-
     Private Shared Function Nodes(tree As TreeView) As String()
         Return tree.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray()
     End Function

@@ -41,10 +41,6 @@ Public Class OrderUploadTests
         form.ButtonZobrazitExcel.PerformClick()
     End Sub
 
-    Private Shared Function Column(form As FormOrderUpload, grid As DataGridView, index As Integer) As String()
-        Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(index).Value)).ToArray()
-    End Function
-
     ''' <summary>Rows of the first sheet of a workbook from row 2, columns A to E as text.</summary>
     Private Shared Function Sheet(file As String) As String()()
         Using book As New XLWorkbook(file)
@@ -86,7 +82,7 @@ Public Class OrderUploadTests
                 Dim form = OpenUpload()
                 OpenFile(form, "objednavka.xlsx")
                 form.ButtonCreateOrderFile.PerformClick()
-                Assert.Equal({"KS", "4 - OK", "8 - available 5", "2 - available 0", "1 - OK", "3 / INVALID EAN"}, Column(form, form.DGdokumenty, 1))
+                Assert.Equal({"KS", "4 - OK", "8 - available 5", "2 - available 0", "1 - OK", "3 / INVALID EAN"}, Column(form.DGdokumenty, 1))
                 Assert.True(form.ButtonUploadOrderFile.Enabled)
             End Sub)
         Dim bin = AppDomain.CurrentDomain.BaseDirectory
@@ -98,10 +94,6 @@ Public Class OrderUploadTests
 
 End Class
 Partial Public Class OrderUploadTests
-
-    Private Shared Function Partners(d As FormDealer, index As Integer) As String()
-        Return d.DG_ZAKAZNICI_KOMPLET_AKTIVNI.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(index).Value)).ToArray()
-    End Function
 
     ''' <summary>Selects a partner row as a click on it does.</summary>
     Private Shared Sub SelectPartner(d As FormDealer, row As Integer)
@@ -134,8 +126,8 @@ Partial Public Class OrderUploadTests
                     End If
                     Dim d = TryCast(f, FormDealer)
                     If d Is Nothing Then Return Reorder(f)
-                    Assert.Equal({"Obchod Praha", "Shop Bratislava"}, Partners(d, 0))
-                    Assert.Equal({"2", "1"}, Partners(d, 5))
+                    Assert.Equal({"Obchod Praha", "Shop Bratislava"}, Column(d.DG_ZAKAZNICI_KOMPLET_AKTIVNI, 0))
+                    Assert.Equal({"2", "1"}, Column(d.DG_ZAKAZNICI_KOMPLET_AKTIVNI, 5))
                     Assert.Equal(Drawing.Color.Red, d.DG_ZAKAZNICI_KOMPLET_AKTIVNI.Rows(0).DefaultCellStyle.ForeColor)
                     d.TextBoxHledejPartnera.Text = "brat"
                     Assert.Equal(1, d.DG_ZAKAZNICI_KOMPLET_AKTIVNI.CurrentCell.RowIndex)
@@ -248,7 +240,7 @@ Partial Public Class OrderUploadTests
                 Dim form = OpenUpload()
                 OpenFile(form, "objednavka.xlsx")
                 form.ButtonCreateOrderFile.PerformClick()
-                Assert.Equal({"KOMISE | A", "8590000000055"}, Column(form, form.DGdokumentyKOMISE, 0).Prepend(form.DGdokumentyKOMISE.Columns(0).HeaderText).Where(Function(x) x <> "EAN"))
+                Assert.Equal({"KOMISE | A", "8590000000055"}, Column(form.DGdokumentyKOMISE, 0).Prepend(form.DGdokumentyKOMISE.Columns(0).HeaderText).Where(Function(x) x <> "EAN"))
                 Assert.True(form.CheckBoxOdeslatKomisi.Checked AndAlso form.CheckBoxOdeslatFakturaci.Checked)
             End Sub)
         Dim bin = AppDomain.CurrentDomain.BaseDirectory

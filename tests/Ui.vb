@@ -64,12 +64,6 @@ Friend Module Ui
         If failure IsNot Nothing Then Throw New TargetInvocationException(failure)
     End Sub
 
-    Function Run(Of T)(f As Func(Of T)) As T
-        Dim result As T
-        Run(Sub() result = f())
-        Return result
-    End Function
-
     Private Sub StartUiThread()
         Dim ready As New ManualResetEventSlim
         Dim t As New Thread(Sub()
@@ -253,6 +247,11 @@ Friend Module Ui
     Sub Setting(name As String, value As String)
         Global.SeltaLio.My.MySettings.Default(name) = value
     End Sub
+
+    ''' <summary>The values of one column of a grid as text, row by row.</summary>
+    Function Column(grid As DataGridView, index As Integer) As String()
+        Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(index).Value)).ToArray()
+    End Function
 
     ''' <summary>The items of a list file of the store as dictionaries of field name to text.</summary>
     Function ListItems(site As String, title As String) As List(Of Dictionary(Of String, String))
