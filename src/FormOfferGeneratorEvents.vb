@@ -1,4 +1,5 @@
 Imports System.IO
+Imports ClosedXML.Excel
 Imports SeltaLio.ModuleGlobal
 
 Partial Public Class FormOfferGenerator
@@ -156,6 +157,9 @@ Partial Public Class FormOfferGenerator
     End Sub
 
     Private Sub FormOfferGenerator_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        PromoBASIC = "BASIC"
+        PromoCOMMISSION = "COMMISSION"
+        PromoPREORDER = "PREORDER"
         ' A Dealer.ini file switches on dealer mode, except in the demo version; the dealer picks
         ' the partner first, and FormDealer sets Tag to "UKONCIT" when none was picked.
         If System.IO.File.Exists(KorenovaSlozka & "\Dealer.ini") And Not DEMOVERZE Then
@@ -183,16 +187,36 @@ Partial Public Class FormOfferGenerator
 
     ''' <summary>
     ''' Each selected catalogue row becomes a green offer row: picture (its ICO file in Tag), style,
-    ''' model name, description and the buying, promo and retail prices, with the item in Tag.
+    ''' model name (material description in Tag), category, the sizes in the Tag of cell 4, the
+    ''' buying, promo and retail prices and the material codes in the Tag of cell 9, with the item in
+    ''' Tag. One row per size follows from the stock report that Order Upload checks against: the
+    ''' report's rows whose ITEM begins with the item, as EAN, ITEM, size and pieces.
     ''' </summary>
     Private Sub ButtonAddToCart_Click(sender As Object, e As EventArgs) Handles ButtonAddToCart.Click
-        For Each r As DataGridViewRow In DGSeznamVyber.SelectedRows
-            With DGpolozky.Rows(DGpolozky.Rows.Add(r.Cells(0).Value, r.Cells(1).Value, r.Cells(2).Value, r.Cells(11).Value, Nothing, Nothing, r.Cells(5).Value, r.Cells(6).Value, r.Cells(7).Value))
-                .Cells(0).Tag = fceStahnoutObrazek(r.Cells(3).Value, "ico", strSlozkaObrazku)
-                .Tag = r.Cells(3).Value
-                .DefaultCellStyle.BackColor = Color.Green
-            End With
-        Next
+        Try
+            Cursor = Cursors.WaitCursor
+            SouborStockStatus = Application.StartupPath & "\STOCK.xlsx"
+            subDownloadSoubor("/sites/INTERNAL/objednavky/_STOCK_STATUS_/STOCKREPORT_NORMAL.xlsx", SouborStockStatus)
+            Dim Sklad As New XLWorkbook(SouborStockStatus)
+            For Each r As DataGridViewRow In DGSeznamVyber.SelectedRows
+                Dim Velikosti = Sklad.Worksheet(1).RowsUsed().Where(Function(v) v.Cell(4).GetString().StartsWith(CStr(r.Cells(3).Value))).ToList()
+                With DGpolozky.Rows(DGpolozky.Rows.Add(r.Cells(0).Value, r.Cells(1).Value, r.Cells(2).Value, r.Cells(12).Value, Nothing, Nothing, r.Cells(5).Value, r.Cells(6).Value, r.Cells(7).Value))
+                    .Cells(0).Tag = fceStahnoutObrazek(r.Cells(3).Value, "ico", strSlozkaObrazku)
+                    .Cells(2).Tag = r.Cells(14).Value
+                    .Cells(4).Tag = String.Join(", ", Velikosti.Select(Function(v) v.Cell(3).GetString()))
+                    .Cells(9).Tag = r.Cells(15).Value
+                    .Tag = r.Cells(3).Value
+                    .DefaultCellStyle.BackColor = Color.Green
+                End With
+                For Each v In Velikosti
+                    DGpolozky.Rows.Add(Nothing, v.Cell(6).GetString(), v.Cell(4).GetString(), Nothing, v.Cell(3).GetString(), v.Cell(5).GetString())
+                Next
+            Next
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "ButtonAddToCart_Click")
+        Finally
+            Cursor = Cursors.Default
+        End Try
     End Sub
 
     Private Sub Tl1_Click(sender As Object, e As EventArgs) Handles tlCATEGORY.Click

@@ -147,36 +147,84 @@ Public Class OfferTests
                     form.DGSeznamVyber.Rows(i).Selected = True
                 Next
                 form.ButtonAddToCart.PerformClick()
-                Assert.Equal(3, form.DGpolozky.Rows.Count)
+                Assert.Equal(9, form.DGpolozky.Rows.Count)
                 Dim added = form.DGpolozky.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Tag) = "ABC-123-02")
-                Assert.Equal("ABC-123|Polo Classic|Bavlněné polo, modré|250.00|199.00|499.00",
-                             String.Join("|", {1, 2, 3, 6, 7, 8}.Select(Function(c) CStr(added.Cells(c).Value))))
+                Assert.Equal("ABC-123|Polo Classic|Trička/Polo|250.00|199.00|499.00|S, M|100% bavlna|M01",
+                             String.Join("|", {1, 2, 3, 6, 7, 8}.Select(Function(c) CStr(added.Cells(c).Value)).Concat({added.Cells(4).Tag, added.Cells(2).Tag, added.Cells(9).Tag})))
                 Assert.Equal(Drawing.Color.Green, added.DefaultCellStyle.BackColor)
                 Assert.EndsWith("ABC-123-02.jpg", CStr(added.Cells(0).Tag))
+                Dim sizes = form.DGpolozky.Rows.Cast(Of DataGridViewRow).SkipWhile(Function(r) r IsNot added).Skip(1).Take(2)
+                Assert.Equal({"8590000000021|ABC-123-021|S|7", "8590000000022|ABC-123-022|M|12"}, sizes.Select(Function(r) String.Join("|", {1, 2, 4, 5}.Select(Function(c) CStr(r.Cells(c).Value)))))
+                Assert.All(sizes, Sub(r) Assert.NotEqual(Drawing.Color.Green, r.DefaultCellStyle.BackColor))
                 form.tl8.PerformClick()
                 form.DGpolozky.ClearSelection()
-                form.DGpolozky.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Tag) = "QWE-500-01").Selected = True
+                For Each r In form.DGpolozky.Rows.Cast(Of DataGridViewRow).Where(Function(x) CStr(If(x.Tag, x.Cells(2).Value)).StartsWith("QWE-500-01"))
+                    r.Selected = True
+                Next
                 form.ButtonOdstranitPolozku.PerformClick()
-                Assert.Equal(2, form.DGpolozky.Rows.Count)
+                Assert.Equal(7, form.DGpolozky.Rows.Count)
                 Answers.Enqueue(DialogResult.No)
                 form.ButtonOfferUpload.PerformClick()
                 Assert.Equal(0, form.DGpolozky.Rows.Count)
             End Sub)
         Dim xlsx = Directory.GetFiles(offers, "*@Obchod Praha@VOC@001@0@OFFER.XLSX").Single()
-        Assert.True(IO.File.Exists(xlsx.Replace("XLSX", "HTML")) AndAlso IO.File.Exists(xlsx.Replace(".XLSX", "2.HTML")))
         Using book As New XLWorkbook(xlsx)
             Dim ws = book.Worksheet(1)
-            Dim rowText = Function(r As Integer) String.Join("|", "BCDEFGH".Select(Function(c) ws.Cell(c & r).GetFormattedString()))
+            Dim rowText = Function(r As Integer) String.Join("|", "BCDEFGHIJK".Select(Function(c) ws.Cell(c & r).GetFormattedString()))
             Dim first = If(ws.Cell("C3").GetString() = "ABC-123-01", 3, 5)
-            Assert.Equal("Polo Classic", ws.Cell("B" & first - 1).GetString())
-            Assert.Equal("ABC-123|ABC-123-01|Bavlněné polo, bílé|VOC|250|250|499", rowText(first))
-            Assert.Equal("ABC-123|ABC-123-02|Bavlněné polo, modré|VOC|250|199|499", rowText(8 - first))
+            Assert.Equal("Polo Classic|||||||XS [10]|S [5]|M [0]", rowText(first - 1))
+            Assert.Equal("ABC-123|ABC-123-01|Trička/Polo|VOC|250|250|499|0|0|0", rowText(first))
+            Assert.Equal("ABC-123|ABC-123-02|Trička/Polo|VOC|250|199|499||0|0", rowText(8 - first))
             Assert.Equal({"SUM(I3:T3)", "V3*G3", "SUM(I5:T5)", "V5*G5", "SUM(V3:V5)", "SUM(W3:W5)"},
                          {"V3", "W3", "V5", "W5", "V6", "W6"}.Select(Function(a) ws.Cell(a).FormulaA1))
             Assert.Equal(2, ws.Pictures.Count)
         End Using
         Dim html = IO.File.ReadAllText(xlsx.Replace("XLSX", "HTML"))
-        Assert.Contains("<td Class='bunka'>ABC-123-02&nbsp;&nbsp;&nbsp;<td Class='bunka-mena'>&nbsp;&nbsp;499.00", html)
+        Assert.Contains("<td Class='bunka'>ABC-123-02&nbsp;&nbsp;&nbsp;<td Class='bunka-mena'>&nbsp;&nbsp;499.00&nbsp;&nbsp;&nbsp;<td Class='bunka'>S, M&nbsp;&nbsp;&nbsp;<td Class='bunka'>Trička/Polo", html)
+        Dim html2 = IO.File.ReadAllText(xlsx.Replace(".XLSX", "2.HTML"))
+        Assert.Contains("<td Class='bunka'>XS, S, M<tr><td Class='bunka'>100% bavlna<tr><td Class='bunka'><a href = 'http://media.dorberia.com/large/mid-par_M01.png'", html2)
+    End Sub
+
+    <Fact>
+    Sub SavedOfferFilledInIsUploadedAsAnOrder()
+        NewRoot("SeltaLio.ini")
+        MediaServer()
+        Dialogs(handler:=Function(f)
+                             If TypeOf f IsNot FormFaktury Then Return False
+                             f.Close()
+                             Return True
+                         End Function)
+        Run(Sub()
+                Dim form = OpenOffer()
+                form.ToolStripButtonClearFilters.PerformClick()
+                form.DGSeznamVyber.Rows(0).Selected = True
+                form.DGSeznamVyber.Rows(2).Selected = True
+                form.ButtonAddToCart.PerformClick()
+                form.tl8.PerformClick()
+                form.TextBoxOptionalNote.Text = "do pátku"
+                Answers.Enqueue(DialogResult.No)
+                form.ButtonOfferUpload.PerformClick()
+                form.Close()
+            End Sub)
+        Dim orders = Directory.CreateDirectory(Path.Combine(Root, "ORDERS")).FullName
+        Using book As New XLWorkbook(Directory.GetFiles(Path.Combine(Root, "OFFERS"), "*.XLSX").Single())
+            Dim ws = book.Worksheet(1)
+            Dim row = Function(title As String) ws.Column("C").CellsUsed().First(Function(c) c.GetString() = title).Address.RowNumber
+            ws.Cell("J" & row("ABC-123-01")).Value = 4
+            ws.Cell("T" & row("XYZ-777-05")).Value = 3
+            book.SaveAs(Path.Combine(orders, "nabidka.xlsx"))
+        End Using
+        Run(Sub()
+                Global.SeltaLio.My.MyProject.Forms.FormUvod.ButtonOrderUpload.PerformClick()
+                Dim form = Global.SeltaLio.My.MyProject.Forms.FormOrderUpload
+                OrderUploadTests.OpenFile(form, "nabidka.xlsx")
+                Assert.Equal("offer", form.ButtonCreateOrderFile.Tag)
+                Assert.Equal("do pátku", form.TextBoxPoznamka.Text)
+                form.ButtonCreateOrderFile.PerformClick()
+                Assert.Equal({"STYL|ITEM|VELIKOST|KS|KATEGORIE|POPIS", "XYZ-777|XYZ-777-05.|S-XL|3 - OK|Bundy/Softshell/Pánské|Softshell Jacket", "ABC-123|ABC-123-011|S|4 - OK|Trička/Polo|Polo Classic"},
+                             OrderUploadTests.Rows(form.DGdokumenty))
+            End Sub)
+        Assert.Equal({"XYZ-777-05.|3", "ABC-123-011|4"}, OrderUploadTests.Sheet(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "IMPORT_CISLO_MAT-FAKTURACE.xlsx")).Select(Function(r) r(0) & "|" & r(1)))
     End Sub
 
     <Fact>

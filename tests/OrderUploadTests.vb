@@ -36,13 +36,13 @@ Public Class OrderUploadTests
     End Sub
 
     ''' <summary>Selects the named workbook of the source folder and opens it.</summary>
-    Private Shared Sub OpenFile(form As FormOrderUpload, name As String)
+    Friend Shared Sub OpenFile(form As FormOrderUpload, name As String)
         form.Soubory.Items.Cast(Of ListViewItem).First(Function(i) i.Text = name).Selected = True
         form.ButtonZobrazitExcel.PerformClick()
     End Sub
 
     ''' <summary>Rows of the first sheet of a workbook from row 2, columns A to E as text.</summary>
-    Private Shared Function Sheet(file As String) As String()()
+    Friend Shared Function Sheet(file As String) As String()()
         Using book As New XLWorkbook(file)
             Return book.Worksheet(1).RowsUsed().Skip(1).Select(Function(r) Enumerable.Range(1, 5).Select(Function(c) r.Cell(c).GetString()).ToArray()).ToArray()
         End Using
@@ -203,32 +203,9 @@ Partial Public Class OrderUploadTests
 End Class
 Partial Public Class OrderUploadTests
 
-    Private Shared Function Rows(grid As DataGridView) As String()
+    Friend Shared Function Rows(grid As DataGridView) As String()
         Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)))).ToArray()
     End Function
-
-    <Fact>
-    Sub OfferLayoutWorkbookLoadsOneRowPerOrderedSize()
-        NewRoot("SeltaLio.ini")
-        Directory.CreateDirectory(Path.Combine(Root, "ORDERS"))
-        Using book As New XLWorkbook(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "OFFER_TEMPLATE.xlsx"))
-            Dim ws = book.Worksheet(1)
-            ws.Cell("B2").Value = "Polo Classic" : ws.Cell("I2").Value = "XS [10]" : ws.Cell("J2").Value = "S [5]"
-            ws.Cell("B3").Value = "ABC-123" : ws.Cell("C3").Value = "ABC-123-01" : ws.Cell("D3").Value = "Bavlněné polo"
-            ws.Cell("I3").Value = 2 : ws.Cell("J3").Value = 0 : ws.Cell("U3").Value = "do pátku"
-            book.SaveAs(Path.Combine(Root, "ORDERS", "nabidka.xlsx"))
-        End Using
-        Dialogs(Function(f) False)
-        Run(Sub()
-                Dim form = OpenUpload()
-                OpenFile(form, "nabidka.xlsx")
-                Assert.Equal({"STYL|ITEM|VELIKOST|KS|KATEGORIE|POPIS", "ABC-123|ABC-123-010|XS|2|Bavlněné polo|Polo Classic"}, Rows(form.DGdokumenty))
-                Assert.Equal("offer", form.ButtonCreateOrderFile.Tag)
-                Assert.True(form.RadioButtonITEM.Checked)
-                Assert.Equal("do pátku", form.TextBoxPoznamka.Text)
-            End Sub)
-        Assert.Empty(Messages)
-    End Sub
 
     <Fact>
     Sub CommissionPartnerGetsKomiseAndFakturaceFiles()
