@@ -63,6 +63,7 @@ Public Class OfferTests
                 Assert.Equal({"[all]", "ABC-123", "QWE-500", "XYZ-777"}, Nodes(form.TreeViewStyle))
                 Assert.Equal({"[all]", "No", "Yes"}, Nodes(form.TreeViewSale))
                 Assert.Equal("BASIC@STANDARD", form.TreeViewPromo.Nodes(0).Name)
+                Assert.Equal("BASIC", form.TreeViewPromo.Nodes(0).Text)
                 Assert.True(form.SplitContainerHlavni.Visible)
             End Sub)
         Assert.True(IO.File.Exists(Path.Combine(Root, "ICO", "QWE-500-01.jpg")))

@@ -72,6 +72,10 @@ Friend Module Ui
                                 Dim timer As New Windows.Forms.Timer With {.Interval = 150}
                                 AddHandler timer.Tick, AddressOf AnswerDialogs
                                 timer.Start()
+                                ' the abort of this thread at the runner's exit must not close the forms left open
+                                AddHandler Application.ThreadException, Sub(sender, e)
+                                                                            If failure Is Nothing AndAlso TypeOf e.Exception IsNot ThreadAbortException Then failure = e.Exception
+                                                                        End Sub
                                 ready.Set()
                                 Application.Run()
                             End Sub)
