@@ -197,9 +197,9 @@ Partial Public Class FormOfferGenerator
             Cursor = Cursors.WaitCursor
             SouborStockStatus = Application.StartupPath & "\STOCK.xlsx"
             subDownloadSoubor("/sites/INTERNAL/objednavky/_STOCK_STATUS_/STOCKREPORT_NORMAL.xlsx", SouborStockStatus)
-            Dim Sklad As New XLWorkbook(SouborStockStatus)
+            Dim RadkySkladu = New XLWorkbook(SouborStockStatus).Worksheet(1).RowsUsed().ToList()
             For Each r As DataGridViewRow In DGSeznamVyber.SelectedRows
-                Dim Velikosti = Sklad.Worksheet(1).RowsUsed().Where(Function(v) v.Cell(4).GetString().StartsWith(CStr(r.Cells(3).Value))).ToList()
+                Dim Velikosti = RadkySkladu.Where(Function(v) v.Cell(4).GetString().StartsWith(CStr(r.Cells(3).Value))).ToList()
                 With DGpolozky.Rows(DGpolozky.Rows.Add(r.Cells(0).Value, r.Cells(1).Value, r.Cells(2).Value, r.Cells(12).Value, Nothing, Nothing, r.Cells(5).Value, r.Cells(6).Value, r.Cells(7).Value))
                     .Cells(0).Tag = fceStahnoutObrazek(r.Cells(3).Value, "ico", strSlozkaObrazku)
                     .Cells(2).Tag = r.Cells(14).Value
