@@ -241,10 +241,10 @@ Partial Public Class FormOrderGenerator
                             ' LabelKomise image at y = 55.
                             Obrazek = New Bitmap(50, 70)
                             Dim gr = Graphics.FromImage(Obrazek)
-                            gr.DrawImage(Image.FromFile(strCestaObrazku), 0, 0)
+                            gr.DrawImage(Image.FromFile(IO.Path.GetFullPath(strCestaObrazku)), 0, 0)
                             gr.DrawImage(LabelKomise.Image, 0, 55)
                         Else
-                            Obrazek = Image.FromFile(strCestaObrazku)
+                            Obrazek = Image.FromFile(IO.Path.GetFullPath(strCestaObrazku))
                         End If
                         DGpolozky.Rows.Item(IndexRadku).Cells(0).Value = Obrazek
                     End If

@@ -64,7 +64,7 @@ Partial Public Class FormOrderGenerator
     End Sub
 
 
-    Private Sub Tl10_Click(sender As Object, e As EventArgs)
+    Private Sub Tl10_Click(sender As Object, e As EventArgs) Handles tl10.Click
 
         SplitContainerListPlusDetail.Dock = DockStyle.Fill
         SplitContainerListPlusDetail.Panel1Collapsed = False

@@ -5,7 +5,7 @@ Imports SeltaLio
 Public Class OfferTests
 
     ''' <summary>Answers FormVyber with a reorder (or a preorder); other dialogs go to the handler.</summary>
-    Private Shared Sub Dialogs(Optional preorder As Boolean = False, Optional handler As Func(Of Form, Boolean) = Nothing)
+    Friend Shared Sub Dialogs(Optional preorder As Boolean = False, Optional handler As Func(Of Form, Boolean) = Nothing)
         OnDialog = Function(f)
                        Dim vyber = TryCast(f, FormVyber)
                        If vyber Is Nothing Then Return handler IsNot Nothing AndAlso handler(f)
