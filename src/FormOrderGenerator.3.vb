@@ -194,7 +194,7 @@ Partial Public Class FormOrderGenerator
             ' it is saved with an empty image path.
             RadekDataGridu = New String() {Nothing, "=", "=", "=", "=", "=", CType(If(PrelozitDoCZ = True, "Celkem:", "Total:"), String), SumaVse.ToString("F2")}
             IndexRadku = DGpolozky.Rows.Add(RadekDataGridu)
-            DGpolozky.Rows.Item(IndexRadku).Cells(0).Value = Icon
+            DGpolozky.Rows.Item(IndexRadku).Cells(0).Value = Icon.ToBitmap()
             subZformatovatRadekGridu(IndexRadku)
             ' Every recalculation rewrites the CSV and HTML files.
             subUlozitObjednavku()
@@ -234,7 +234,7 @@ Partial Public Class FormOrderGenerator
                     IndexRadku = DGpolozky.Rows.Add(RadekDataGridu)
                     ' An empty path marks the saved total row, which is removed again below.
                     If strCestaObrazku = "" Then
-                        DGpolozky.Rows.Item(IndexRadku).Cells(0).Value = Icon
+                        DGpolozky.Rows.Item(IndexRadku).Cells(0).Value = Icon.ToBitmap()
                     Else
                         If RadekDataGridu(7) = 0 Then
                             ' 50x70 canvas with the product image at the origin and the

@@ -137,6 +137,107 @@ Partial Public Class FormOrderGenerator
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Each size of the shown style with a quantity above 0 in its Order cell becomes an order row:
+    ''' the style's thumbnail (its ICO file in the row's Tag), EAN, item, name, size, counts, the
+    ''' discounted buying price and the total. Under the COMMISSION filter price and total are "0",
+    ''' which marks a commission row. An EAN already in the order gets the quantity added.
+    ''' </summary>
+    Private Sub ButtonAddToCart_Click(sender As Object, e As EventArgs) Handles ButtonAddToCart.Click
+        Try
+            Dim Velikosti = DGDetail.Rows.Cast(Of DataGridViewRow).Where(Function(r) Val(CStr(r.Cells(5).Value)) > 0).ToList()
+            If Velikosti.Count = 0 Then Exit Sub
+            Dim bolKomise As Boolean = ToolStripStatusLabelOffer.Tag = "COMMISSION"
+            Dim decCena As Decimal = If(bolKomise, 0, CDec(DetailBuyPromo.Text))
+            ' The total row goes first, so that the search below and the new rows see item rows only.
+            subOdstranitRadekSouctu()
+            For Each Velikost In Velikosti
+                Dim intKusy As Integer = Val(CStr(Velikost.Cells(5).Value))
+                If fceHledatVObjednavce(Velikost.Cells(0).Value, 1, DGpolozky) Then
+                    intKusy += DGpolozky.Rows(IndexRadku).Cells(5).Value
+                Else
+                    ' Under the COMMISSION filter the picture already carries the commission image.
+                    IndexRadku = DGpolozky.Rows.Add(PictureBoxModel.Image, Velikost.Cells(0).Value, Velikost.Cells(1).Value, Velikost.Cells(2).Value, Velikost.Cells(3).Value)
+                    DGpolozky.Rows(IndexRadku).Tag = fceStahnoutObrazek(LabelModel.Text, "ico", strSlozkaObrazku)
+                End If
+                DGpolozky.Rows(IndexRadku).Cells(5).Value = intKusy
+                DGpolozky.Rows(IndexRadku).Cells(6).Value = If(bolKomise, "0", decCena.ToString("F2"))
+                DGpolozky.Rows(IndexRadku).Cells(7).Value = If(bolKomise, "0", (intKusy * decCena).ToString("F2"))
+            Next
+            subSecistCenu()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "ButtonAddToCart_Click")
+        End Try
+    End Sub
+
+    Private Sub ButtonOdstranitPolozku_Click(sender As Object, e As EventArgs) Handles ButtonOdstranitPolozku.Click
+        Try
+            ' The total row ("=" in cell 1) stays here, as subOdstranitRadekSouctu removes the last
+            ' row before the sum is rebuilt.
+            For Each Radek As DataGridViewRow In DGpolozky.SelectedRows
+                If Radek.Cells(1).Value <> "=" Then DGpolozky.Rows.Remove(Radek)
+            Next
+            subOdstranitRadekSouctu()
+            subSecistCenu()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "ButtonOdstranitPolozku_Click")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Writes the order files and uploads them into /objednavky under the name Order Upload gives
+    ''' an EAN order, with price source "X", as the files carry the prices. A commission partner's
+    ''' order is split into the KOMISE and FAKTURACE files. Then the order in progress ends.
+    ''' </summary>
+    Private Sub ButtonOrderUpload_Click(sender As Object, e As EventArgs) Handles ButtonOrderUpload.Click
+        Try
+            If RadioButtonCashOnDelivery.Checked = False And RadioButtonBankTransfer.Checked = False Then
+                MsgBox(If(PrelozitDoCZ, "Vyberte platební metodu", "Please, select payment method"), MsgBoxStyle.Information, "SELTALIO")
+                Exit Sub
+            End If
+            ' The last row is the total row, so an order with items has two rows at least.
+            If DGpolozky.Rows.Count < 2 Then
+                MsgBox(If(PrelozitDoCZ, "Objednávka neobsahuje žádné položky.", "The order holds no items."), MsgBoxStyle.Information, "SELTALIO")
+                Exit Sub
+            End If
+
+            strVystupniSoubor = Application.StartupPath & "\IMPORT_EAN"
+            strJmenoSharepointSouboru = LabelOdberatel.Text & "@EAN@" & LabelKodCeny.Text & "@" & DropDownButtonSklad.Text & "@" & DropDownButtonTypObjednavky.Text & "@X@" & Date.Now.ToString("ddMMyyHHmm") & "=IMPORT_EAN.xlsx"
+            If LabelKomise.Visible Then
+                subOdeslatSoubor("-KOMISE.xlsx", "KomiseANO")
+                subOdeslatSoubor("-FAKTURACE.xlsx", "KomiseNE")
+            Else
+                subOdeslatSoubor(If(DropDownButtonTypObjednavky.Text = "0", "-FAKTURACE.xlsx", "-PREORDER.xlsx"), "Vsechno")
+            End If
+
+            ' The page of the sent order is kept in HISTORY, and its CSV no longer reloads.
+            IO.File.Move(KorenovaSlozka & strJmenoRozpracovaneObjednavky & ".html", KorenovaSlozka & "\HISTORY\" & Date.Now.ToString("yyyy-MM-dd_HH-mm@") & strJmenoRozpracovaneObjednavky.Replace("\ORDERS\", "") & ".html")
+            IO.File.Delete(KorenovaSlozka & strJmenoRozpracovaneObjednavky & ".csv")
+
+            MsgBox(If(PrelozitDoCZ, "Objednávka byla úspěšně odeslána do DORBERIA.", "ORDER was succesfully loaded to DORBERIA."), MsgBoxStyle.Information, "SELTALIO")
+            ' As in Order Upload: back to FormUvod in dealer mode, else End stops the application.
+            Me.Dispose()
+            If bolDealerVerze Then
+                FormUvod.Show()
+            Else
+                End
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "ButtonOrderUpload_Click")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Writes one order file; uploads it with its metadata when it holds rows (the file of all rows
+    ''' always does).
+    ''' </summary>
+    Private Sub subOdeslatSoubor(strPripona As String, strKomise As String)
+        subVytvoritXLSX_EAN(strVystupniSoubor & strPripona, strKomise)
+        If strKomise = "Vsechno" Or bolXLSXsouborObsahujeRadky Then
+            subUploadSoubor("/objednavky", strVystupniSoubor & strPripona, strJmenoSharepointSouboru.Replace(".xlsx", strPripona), LabelOdberatel.Text, CInt(LabelKlicOdb.Text), LabelKodCeny.Text, DropDownButtonSklad.Text, DropDownButtonTypObjednavky.Text, If(RadioButtonCashOnDelivery.Checked, "5 - dobírkou", "1 - převodem"))
+        End If
+    End Sub
+
     Private Sub TextBoxStyle_TextChanged(sender As Object, e As EventArgs) Handles TextBoxStyle.TextChanged
         Dim search As String
         Dim node As TreeNode

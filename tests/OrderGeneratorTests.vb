@@ -90,4 +90,98 @@ Public Class OrderGeneratorTests
         Assert.Empty(Messages)
     End Sub
 
+    Private Shared Sub ShowStyle(form As FormOrderGenerator, row As Integer)
+        form.DGSeznamVyber.ClearSelection()
+        form.DGSeznamVyber.Rows(row).Selected = True
+    End Sub
+
+    <Fact>
+    Sub AddedSizesMakeTheOrderInProgressThatANewFormReloads()
+        NewRoot("SeltaLio.ini")
+        MediaServer()
+        OfferTests.Dialogs()
+        Dim saved = Path.Combine(Root, "ORDERS", "1001@Obchod Praha@0")
+        Run(Sub()
+                Dim form = OpenOrder()
+                ShowStyle(form, 1)
+                form.ButtonAddToCart.PerformClick()
+                Assert.Equal(0, form.DGpolozky.Rows.Count)
+                form.DGDetail.Rows(0).Cells(5).Value = "2"
+                form.DGDetail.Rows(1).Cells(5).Value = "1"
+                form.ButtonAddToCart.PerformClick()
+                form.DGDetail.Rows(0).Cells(5).Value = "0"
+                form.ButtonAddToCart.PerformClick()
+                ShowStyle(form, 0)
+                form.DGDetail.Rows(1).Cells(5).Value = "1"
+                form.ButtonAddToCart.PerformClick()
+                Assert.Equal({"8590000000021|ABC-123-021|Polo Classic|S|2|199.00|398.00", "8590000000022|ABC-123-022|Polo Classic|M|2|199.00|398.00",
+                              "8590000000011|ABC-123-011|Polo Classic|S|1|250.00|250.00", "=|=|=|=|=|Celkem:|1046.00"},
+                             form.DGpolozky.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", Enumerable.Range(1, 7).Select(Function(c) CStr(r.Cells(c).Value)))))
+                Assert.EndsWith("ABC-123-02.jpg", CStr(form.DGpolozky.Rows(0).Tag))
+                form.DGpolozky.ClearSelection()
+                form.DGpolozky.Rows(1).Selected = True
+                form.DGpolozky.Rows(3).Selected = True
+                form.ButtonOdstranitPolozku.PerformClick()
+                Assert.Equal({"8590000000021", "8590000000011", "="}, Column(form.DGpolozky, 1))
+                Assert.Equal("OBJEDNÁVKA: 648.00 VOC", form.tl8.Text)
+                form.ButtonOrderUpload.PerformClick()
+                form.Close()
+            End Sub)
+        Assert.Equal({"Vyberte platební metodu"}, Messages)
+        Assert.Empty(ListItems("sites/INTERNAL", "objednavky"))
+        Assert.Equal(3, IO.File.ReadAllLines(saved & ".csv").Length)
+        Assert.Contains("<td Class='bunka'>ABC-123-011<td Class='bunka'>Polo Classic<td Class='bunka'>S<td Class='bunka'>1<td Class='bunka'>250.00", IO.File.ReadAllText(saved & ".html"))
+        Run(Sub()
+                Dim form = OpenOrder()
+                Assert.Equal({"8590000000021", "8590000000011", "="}, Column(form.DGpolozky, 1))
+                Assert.Equal("648.00", form.DGpolozky.Rows(2).Cells(7).Value)
+                Assert.IsAssignableFrom(Of Drawing.Image)(form.DGpolozky.Rows(0).Cells(0).Value)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub CommissionPartnersOrderIsSentAsKomiseAndFakturaceFiles()
+        NewRoot("SeltaLio.ini", "Dealer.ini")
+        MediaServer()
+        OfferTests.Dialogs(handler:=Function(f)
+                                        Dim d = TryCast(f, FormDealer)
+                                        If d Is Nothing Then Return False
+                                        d.TextBoxHledejPartnera.Text = "praha"
+                                        d.TextBoxHledejPartnera.Text = "brat"
+                                        d.DG_ZAKAZNICI_KOMPLET_AKTIVNI.Rows(1).Selected = True
+                                        d.ButtonVybrat.PerformClick()
+                                        Return True
+                                    End Function)
+        Run(Sub()
+                Dim form = OpenOrder()
+                ShowStyle(form, 0)
+                Assert.Equal({"S-XL|30", "M|13"}, form.DGDetail.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(3).Value & "|" & r.Cells(4).Value))
+                form.DGDetail.Rows(0).Cells(5).Value = "2"
+                form.ButtonAddToCart.PerformClick()
+                form.TreeViewPromo.SelectedNode = form.TreeViewPromo.Nodes("BASIC@STANDARD")
+                ShowStyle(form, 0)
+                form.DGDetail.Rows(1).Cells(5).Value = "3"
+                form.ButtonAddToCart.PerformClick()
+                Assert.Equal("OBJEDNÁVKA (10% OFF): 750.00 VOC", form.tl8.Text)
+                form.RadioButtonBankTransfer.Checked = True
+                Answers.Enqueue("orders@partner.example")
+                Answers.Enqueue("orders@partner.example")
+                form.ButtonOrderUpload.PerformClick()
+                Assert.True(form.IsDisposed)
+                Assert.True(Global.SeltaLio.My.MyProject.Forms.FormUvod.Visible)
+            End Sub)
+        Dim items = ListItems("sites/INTERNAL", "objednavky")
+        Assert.Equal(2, items.Count)
+        Assert.Matches("^Shop Bratislava@EAN@VOC@001@0@X@\d{10}=IMPORT_EAN-KOMISE\.xlsx$", items(0)("FileLeafRef"))
+        Assert.Equal(items(0)("FileLeafRef").Replace("KOMISE", "FAKTURACE"), items(1)("FileLeafRef"))
+        For Each pair In {("odberatel", "Shop Bratislava"), ("klic_odb", "1002"), ("kod_ceny", "VOC"), ("typ_obj", "0"), ("Aplikace", "OrderGenerator"), ("ZpusobPlatby", "1 - převodem")}
+            Assert.Equal(pair.Item2, items(1)(pair.Item1))
+        Next
+        Dim library = Path.Combine(StoreDir, "sites", "INTERNAL", "objednavky")
+        Assert.Equal({"8590000000055|2|0|1002|>KOMISE< "}, OrderUploadTests.Sheet(Path.Combine(library, items(0)("FileLeafRef"))).Select(Function(r) String.Join("|", r)))
+        Assert.Equal({"8590000000011|3|250|1002|>FAKTURACE< "}, OrderUploadTests.Sheet(Path.Combine(library, items(1)("FileLeafRef"))).Select(Function(r) String.Join("|", r)))
+        Assert.Single(Directory.GetFiles(Path.Combine(Root, "HISTORY"), "*@1002@Shop Bratislava@0.html"))
+        Assert.Empty(Directory.GetFiles(Path.Combine(Root, "ORDERS")))
+    End Sub
+
 End Class
