@@ -75,19 +75,22 @@ Public Class OfferTests
         Assert.Empty(Messages)
     End Sub
 
+    ''' <summary>In FormDealer, searches the partners and loads Shop Bratislava.</summary>
+    Friend Shared Function PickShopBratislava(f As Form) As Boolean
+        Dim d = TryCast(f, FormDealer)
+        If d Is Nothing Then Return False
+        d.TextBoxHledejPartnera.Text = "praha"
+        d.TextBoxHledejPartnera.Text = "brat"
+        d.DG_ZAKAZNICI_KOMPLET_AKTIVNI.Rows(1).Selected = True
+        d.ButtonVybrat.PerformClick()
+        Return True
+    End Function
+
     <Fact>
     Sub DealerModeLoadsForThePickedPartner()
         NewRoot("SeltaLio.ini", "Dealer.ini")
         MediaServer()
-        Dialogs(handler:=Function(f)
-                             Dim d = TryCast(f, FormDealer)
-                             If d Is Nothing Then Return False
-                             d.TextBoxHledejPartnera.Text = "praha"
-                             d.TextBoxHledejPartnera.Text = "brat"
-                             d.DG_ZAKAZNICI_KOMPLET_AKTIVNI.Rows(1).Selected = True
-                             d.ButtonVybrat.PerformClick()
-                             Return True
-                         End Function)
+        Dialogs(handler:=AddressOf PickShopBratislava)
         Run(Sub()
                 Dim form = OpenOffer()
                 Assert.Equal("Shop Bratislava", form.LabelOdberatel.Text)

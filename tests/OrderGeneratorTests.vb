@@ -143,15 +143,7 @@ Public Class OrderGeneratorTests
     Sub CommissionPartnersOrderIsSentAsKomiseAndFakturaceFiles()
         NewRoot("SeltaLio.ini", "Dealer.ini")
         MediaServer()
-        OfferTests.Dialogs(handler:=Function(f)
-                                        Dim d = TryCast(f, FormDealer)
-                                        If d Is Nothing Then Return False
-                                        d.TextBoxHledejPartnera.Text = "praha"
-                                        d.TextBoxHledejPartnera.Text = "brat"
-                                        d.DG_ZAKAZNICI_KOMPLET_AKTIVNI.Rows(1).Selected = True
-                                        d.ButtonVybrat.PerformClick()
-                                        Return True
-                                    End Function)
+        OfferTests.Dialogs(handler:=AddressOf OfferTests.PickShopBratislava)
         Run(Sub()
                 Dim form = OpenOrder()
                 ShowStyle(form, 0)
