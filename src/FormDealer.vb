@@ -147,7 +147,6 @@ Public Class FormDealer
                     Dim HodnotaDotazu As String = strVysledekDialogu.Replace("email:", "")
                     CQdotaz.ViewXml = "<View><Query><Where><Eq><FieldRef Name='E_MAIL' /><Value Type='Text'>" + SecurityElement.Escape(HodnotaDotazu) + "</Value></Eq></Where><OrderBy><FieldRef Name='SELECT_FIRST_DA' Ascending='False' /></OrderBy></Query></View>"
                     PolozkySeznamu = seznam.GetItems(CQdotaz)
-                    SharepointContext.Dispose()
                     SharepointContext.Load(PolozkySeznamu)
                     SharepointContext.ExecuteQuery()
 
@@ -186,7 +185,7 @@ Public Class FormDealer
                     strDealerID = DropDownButtonDealerID.Text
                     ' DID passes the selected dealer ID to the app; Process.Start opens the
                     ' address in the default browser.
-                    Dim Adresa_list As String = "https://apps.powerapps.com/play/<app-id>?tenantId=<tenant-id>?DID=" & strDealerID
+                    Dim Adresa_list As String = "https://apps.powerapps.com/play/<app-id>?tenantId=<tenant-id>&DID=" & strDealerID
                     Process.Start(Adresa_list)
                 Case "OrderUpload"
                     GroupBox_INI.Visible = True
@@ -450,8 +449,8 @@ Public Class FormDealer
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            Dim strUserName As String = "<username>"
-            Dim strPassword As String = "<password>"
+            Dim strUserName As String = My.Settings.JmenoDealerFLOAT
+            Dim strPassword As String = My.Settings.HesloDealerFLOAT
 
             Dim secureString As New SecureString()
             For Each c As Char In strPassword.ToCharArray()

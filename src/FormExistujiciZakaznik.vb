@@ -55,7 +55,6 @@ TryAgain:
                     CamlQuery.ViewXml = "<View><Query><Where><Eq><FieldRef Name='DEALER_ID' /><Value Type='Text'>" + System.Security.SecurityElement.Escape(ParametrVyberu) + "</Value></Eq></Where><OrderBy><FieldRef Name='INV_COMPANY' Ascending='True' /></OrderBy></Query></View>"
             End Select
             VybranyEnumListitem = VybranySPseznam.GetItems(CamlQuery)
-            SharepointContext.Dispose()
             SharepointContext.Load(VybranyEnumListitem) : SharepointContext.ExecuteQuery()
             If VybranyEnumListitem.Count = 0 Then
                 ' NO DATA

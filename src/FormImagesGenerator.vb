@@ -241,6 +241,8 @@ Public Class FormImagesGenerator
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "subExportujPolozky")
         Finally
+            ' A failed export releases export.csv too, so that the next one can replace it.
+            If CSVsouborExport IsNot Nothing Then CSVsouborExport.Close()
             Me.Cursor = Cursors.Default
             ProgressBar.Value = 0
             LabelInfo.Text = ""

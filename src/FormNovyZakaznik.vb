@@ -50,8 +50,11 @@ Public Class FormNovyZakaznik
             ' entries by text and finds nothing in an empty list.
             subZjistitObsahSeznamuZeme()
             ' A Tag that is not numeric makes CInt throw inside the loader. The error is caught
-            ' there and reported, and the form stays empty.
-            If Tag <> "novy_zakaznik" Then subZjistitObsahSeznamuByznysKONTAKTY()
+            ' there and reported, and the form stays empty. A partner to modify or delete is
+            ' loaded from the list that update and delete write to, through SharepointContext.
+            If Tag <> "novy_zakaznik" Then
+                If ButtonVytvoritZakaznika.Tag = "MODIFY PARTNER" Then subZjistitObsahSeznamuByznysDodaciAdresa() Else subZjistitObsahSeznamuByznysKONTAKTY()
+            End If
             If PrelozitDoCZ Then
                 Text = JazykCZ.GetString("FormNovyZakaznik")
                 ButtonESC.Text = JazykCZ.GetString("storno")
@@ -68,8 +71,8 @@ Public Class FormNovyZakaznik
     End Sub
     Private Sub subZjistitObsahSeznamuByznysKONTAKTY()
         Try
-            Dim CurrentUSER As String = "user@tenant.example"
-            Dim PassW0rd As String = "<PASSWORD>"
+            Dim CurrentUSER As String = My.Settings.JmenoPartnerFLOAT
+            Dim PassW0rd As String = My.Settings.HesloPartnerFLOAT
             Dim SecurePassword As New SecureString
             For Each c In PassW0rd.ToCharArray()
                 SecurePassword.AppendChar(c)

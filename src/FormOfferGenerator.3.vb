@@ -30,7 +30,8 @@ Partial Public Class FormOfferGenerator
             ' customer, price code, warehouse and order type gets the same name and replaces the
             ' first.
             strVystupniSoubor = KorenovaSlozka & "\OFFERS\" & DateTime.Now.ToString("yyyy-MM-dd_HH-mm@") & LabelOdberatel.Text & "@" & LabelKodCeny.Text & "@" & DropDownButtonSklad.Text & "@" & DropDownButtonTypObjednavky.Text & "@OFFER.XLSX"
-            subVytvoritXLSX_Offer(strVystupniSoubor)
+            ' A workbook that could not be written ends here, and the offer rows stay.
+            If Not fceVytvoritXLSX_Offer(strVystupniSoubor) Then Exit Sub
             ' Both HTML names are built from the Excel name, so all three files of one offer share
             ' the same stem.
             subGenerateHTML(strVystupniSoubor.Replace("XLSX", "HTML"))
@@ -54,7 +55,7 @@ Partial Public Class FormOfferGenerator
             Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub subVytvoritXLSX_Offer(strSoubor As String)
+    Private Function fceVytvoritXLSX_Offer(strSoubor As String) As Boolean
         Dim bunkaA As IXLCell
         Try
             Cursor = Cursors.WaitCursor
@@ -96,7 +97,7 @@ Partial Public Class FormOfferGenerator
                     ' decimal separator.
                     workSheet.Cell("F" & CStr(cislo_radku_obrazky)).Value = Replace(radek.Cells(6).Value, ",", ".") 'price
                     workSheet.Cell("G" & CStr(cislo_radku_obrazky)).Value = Replace(radek.Cells(7).Value, ",", ".") 'zlava
-                    workSheet.Cell("H" & CStr(cislo_radku_obrazky)).Value = Replace(radek.Cells(8).Value, ",", ".") 'price net
+                    workSheet.Cell("H" & CStr(cislo_radku_obrazky)).Value = Replace(radek.Cells(8).Value, ",", ".") 'RRP
                     'Text_OptionalNote
                     workSheet.Cell("U" & CStr(cislo_radku_obrazky)).Value = Text_OptionalNote
                     'SOUCTOVE SLOUPCE
@@ -169,13 +170,13 @@ Partial Public Class FormOfferGenerator
             workSheet.Style.Alignment.Vertical = XLAlignmentVerticalValues.Center   'zmeny centrovat vsechny texty ve workSheet
 
             workbook.Save()
-
+            Return True
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "subVytvoritXLSX_Offer")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "fceVytvoritXLSX_Offer")
         Finally
             Cursor = Cursors.Default
         End Try
-    End Sub
+    End Function
     Private Sub TextBoxStyle_TextChanged(sender As Object, e As EventArgs) Handles TextBoxStyle.TextChanged
         Dim search As String
         Dim node As TreeNode

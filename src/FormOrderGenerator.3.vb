@@ -131,9 +131,9 @@ Partial Public Class FormOrderGenerator
             ' A missing field shows "n/a", and prices are shown with two decimals, for example
             ' "12.5" becomes "12.50".
             DetailPromo.Text = IIf(PolozkySeznamu(0).Item("PROMO_NAME") Is Nothing, "n/a", Trim(PolozkySeznamu(0).Item("PROMO_NAME")))
-            DetailBuy.Text = IIf(PolozkySeznamu(0).Item("BUY_BASIC") Is Nothing, "n/a", CType(Trim(PolozkySeznamu(0).Item("BUY_BASIC")), Decimal).ToString("F2"))
-            DetailBuyPromo.Text = IIf(PolozkySeznamu(0).Item("BUY_PROMO") Is Nothing, "n/a", CType(Trim(PolozkySeznamu(0).Item("BUY_PROMO")), Decimal).ToString("F2"))
-            DetailRRP.Text = IIf(PolozkySeznamu(0).Item("RRP_BASIC") Is Nothing, "n/a", CType(Trim(PolozkySeznamu(0).Item("RRP_BASIC")), Decimal).ToString("F2"))
+            DetailBuy.Text = If(PolozkySeznamu(0).Item("BUY_BASIC") Is Nothing, "n/a", CType(Trim(PolozkySeznamu(0).Item("BUY_BASIC")), Decimal).ToString("F2"))
+            DetailBuyPromo.Text = If(PolozkySeznamu(0).Item("BUY_PROMO") Is Nothing, "n/a", CType(Trim(PolozkySeznamu(0).Item("BUY_PROMO")), Decimal).ToString("F2"))
+            DetailRRP.Text = If(PolozkySeznamu(0).Item("RRP_BASIC") Is Nothing, "n/a", CType(Trim(PolozkySeznamu(0).Item("RRP_BASIC")), Decimal).ToString("F2"))
             ' Any nonzero BUYid shows the sale picture.
             PictureBoxSale.Visible = IIf(PolozkySeznamu(0).Item("BUYid") = 0, False, True)
             DetailDescription.Text = strPopis

@@ -180,9 +180,10 @@ Partial Public Class FormOrderGenerator
     End Function
 
     Private Sub DGpolozky_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGpolozky.CellEndEdit
-        ' Total = quantity * price in two decimals, for example 3 * 12.5 gives "37.50". CDec uses
-        ' the current culture, and with no Try a non-numeric cell raises an unhandled error.
-        DGpolozky.Rows(e.RowIndex).Cells(7).Value = (CDec(DGpolozky.Rows(e.RowIndex).Cells(5).Value) * CDec(DGpolozky.Rows(e.RowIndex).Cells(6).Value)).ToString("F2")
+        ' Total = quantity * price in two decimals, for example 3 * 12.5 gives "37.50". A
+        ' commission row keeps its "0", which sends it to the KOMISE file. CDec uses the current
+        ' culture, and with no Try a non-numeric cell raises an unhandled error.
+        If DGpolozky.Rows(e.RowIndex).Cells(7).Value <> "0" Then DGpolozky.Rows(e.RowIndex).Cells(7).Value = (CDec(DGpolozky.Rows(e.RowIndex).Cells(5).Value) * CDec(DGpolozky.Rows(e.RowIndex).Cells(6).Value)).ToString("F2")
         ' The removal must run before the sum is rebuilt.
         subOdstranitRadekSouctu()
         subSecistCenu()

@@ -73,8 +73,8 @@ Partial Public Class FormOrderUpload
                 Dim ListCamlQuery As New CamlQuery
 
                 '*** SharePoint connection
-                Dim strUserName As String = "user@tenant.example"
-                Dim strPassword As String = "YOUR_PASSWORD"
+                Dim strUserName As String = My.Settings.JmenoFLOAT
+                Dim strPassword As String = My.Settings.HesloFLOAT
                 Dim secureStr As New SecureString
                 For Each c As Char In strPassword.ToCharArray()
                     secureStr.AppendChar(c)

@@ -103,7 +103,8 @@ Partial Public Class FormOrderUpload
     End Sub
 
     ''' <summary>
-    ''' Adds PocetKusu to the number already in the cell and returns the sum as text.
+    ''' Adds PocetKusu to the number already in the cell and returns the sum as text. A cell that
+    ''' holds no number throws to the caller, which then saves nothing.
     ''' </summary>
     Private Function fcePocetKusu$(ByVal ObsahBunky$, PocetKusu$)
         Try
@@ -112,7 +113,7 @@ Partial Public Class FormOrderUpload
             ObsahBunky = If(ObsahBunky = "", "0", ObsahBunky)
             fcePocetKusu = (CInt(ObsahBunky) + CInt(PocetKusu)).ToString
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, NameOf(fcePocetKusu))
+            Throw
         Finally
 
         End Try

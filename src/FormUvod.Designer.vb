@@ -256,7 +256,7 @@ Partial Class FormUvod
         'OpenFileDialog1
         '
         Me.OpenFileDialog1.FileName = "*.ini"
-        Me.OpenFileDialog1.Filter = """INI files|*.ini"""
+        Me.OpenFileDialog1.Filter = "INI files|*.ini"
         Me.OpenFileDialog1.InitialDirectory = "C:\"
         Me.OpenFileDialog1.Title = "Open SeltaLio.ini"
         '

@@ -87,7 +87,7 @@ Public Class FormUvod
             subZjistiNezaplacenefaktury()
 
             'float jako Powerapp
-            Process.Start("https://apps.powerapps.com/play/APP_ID_PLACEHOLDER?tenantId=TENANT_ID_PLACEHOLDER&skipAppMetadata=false?PID=" & strPartnerID)
+            Process.Start("https://apps.powerapps.com/play/APP_ID_PLACEHOLDER?tenantId=TENANT_ID_PLACEHOLDER&skipAppMetadata=false&PID=" & strPartnerID)
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "ButtonOK_Click")

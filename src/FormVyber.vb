@@ -58,14 +58,12 @@ Public Class FormVyber
                             FormOrderUpload.DropDownButtonTypObjednavky.Text = If(RadioButton1.Checked = True, "0", "1")
                             FormOrderUpload.CheckBoxCheckAvailability.Checked = If(RadioButton1.Checked = True, True, False)
                             ' A future order extends type "1" with the price-list suffix, e.g.
-                            ' RadioButton180 gives "1180".
+                            ' RadioButton180 gives "1180", and is dispatched on the picked date.
                             If RadioButton2.Checked Then 'vybrano objednavky budouci
                                 DatumExpedice = DateTimePickerDeliveryDate.Value
                                 If RadioButton000.Checked Then FormOrderUpload.DropDownButtonTypObjednavky.Text = "1000"
-                                ' RadioButton180 and RadioButton300 overwrite the picked date, so
-                                ' the picker value is kept only with RadioButton000.
-                                If RadioButton180.Checked Then FormOrderUpload.DropDownButtonTypObjednavky.Text = "1180" : DatumExpedice = New Date(2023, 3, 1)
-                                If RadioButton300.Checked Then FormOrderUpload.DropDownButtonTypObjednavky.Text = "1300" : DatumExpedice = New Date(2023, 10, 1)
+                                If RadioButton180.Checked Then FormOrderUpload.DropDownButtonTypObjednavky.Text = "1180"
+                                If RadioButton300.Checked Then FormOrderUpload.DropDownButtonTypObjednavky.Text = "1300"
                             End If
                             FormOrderUpload.Text = "ORDER UPLOAD [" & If(RadioButton2.Checked, RadioButton2.Text & " - " & DatumExpedice.ToShortDateString, RadioButton1.Text) & "]"
                     End Select

@@ -47,8 +47,8 @@ Module ModuleGlobal
     Public Sub subPripojitSharepoint()
         Try
             Dim strUsername, strPassword As String
-            strUsername = "user@company.example"
-            strPassword = "<password>"
+            strUsername = My.Settings.JmenoINTERNAL
+            strPassword = My.Settings.HesloINTERNAL
             Dim securePassword As New SecureString
             For Each c As Char In strPassword
                 securePassword.AppendChar(c)
@@ -102,6 +102,7 @@ Module ModuleGlobal
             Dim FileDateExePuvodni As Date = System.IO.File.GetLastWriteTime(KorenovaSlozka & "\SeltaLio.exe")
             Dim FileDateExeSharepoint As Date = response.LastModified
             If Format(FileDateExePuvodni, "yyyyMMddHHmm") >= Format(FileDateExeSharepoint, "yyyyMMddHHmm") Then
+                response.Close()
                 Return False
             End If
             If (response.StatusCode = System.Net.HttpStatusCode.OK OrElse response.StatusCode = System.Net.HttpStatusCode.MovedPermanently OrElse response.StatusCode = System.Net.HttpStatusCode.Found) AndAlso response.ContentType.StartsWith("application/", StringComparison.OrdinalIgnoreCase) Then
@@ -119,6 +120,10 @@ Module ModuleGlobal
                     End Using
                     responseStream.Close()
                 End Using
+            Else
+                ' Nothing was saved, so there is no update to start.
+                response.Close()
+                Return False
             End If
 
             'Ulozit jako NewVersion.exe:
@@ -151,6 +156,10 @@ Module ModuleGlobal
                     End Using
                     responseStream.Close()
                 End Using
+            Else
+                ' Nothing was saved, so there is no update to start.
+                response.Close()
+                Return False
             End If
 
             System.Windows.Forms.Application.DoEvents()

@@ -82,6 +82,13 @@ Public Class ImagesTests
         Assert.Contains("<a href = 'BR-20511-01' target='_blank'>", html)
         Assert.Contains("Lněné šaty<br /><strong><font size='6'>BR-20511-01</font></strong><br /><br />Letní lněné šaty s páskem", html)
         Assert.Contains("Všechny položky úspěšně staženy.", Messages)
+
+        ' An export that fails (a file stands where an item's folder goes) releases export.csv too.
+        Directory.Delete(Path.Combine(images, "BR-10234-02"), True)
+        IO.File.WriteAllText(Path.Combine(images, "BR-10234-02"), "")
+        Run(Sub() OpenImages().ButtonExportAll.PerformClick())
+        Using IO.File.Open(Path.Combine(images, "export.csv"), FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+        End Using
     End Sub
 
     <Fact>

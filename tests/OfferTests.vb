@@ -167,6 +167,14 @@ Public Class OfferTests
                 Next
                 form.ButtonOdstranitPolozku.PerformClick()
                 Assert.Equal(7, form.DGpolozky.Rows.Count)
+                ' A thumbnail that can't be read stops the offer, and its rows stay.
+                Dim thumbnail = CStr(added.Cells(0).Tag)
+                IO.File.Move(thumbnail, thumbnail & ".tmp")
+                form.ButtonOfferUpload.PerformClick()
+                Assert.Equal(7, form.DGpolozky.Rows.Count)
+                Assert.DoesNotContain(Messages, Function(m) m.StartsWith("Nabídka byla uložena."))
+                IO.File.Move(thumbnail & ".tmp", thumbnail)
+                Array.ForEach(Directory.GetFiles(offers), AddressOf IO.File.Delete)
                 Answers.Enqueue(DialogResult.No)
                 form.ButtonOfferUpload.PerformClick()
                 Assert.Equal(0, form.DGpolozky.Rows.Count)

@@ -79,12 +79,16 @@ Public Class OrderGeneratorTests
         NewRoot("SeltaLio.ini")
         MediaServer()
         OfferTests.Dialogs()
+        ' A price the list leaves empty shows "n/a".
+        Dim prices = Path.Combine(StoreDir, "sites", "INTERNAL", "B2B_CZ_SHAREPOINT.xml")
+        IO.File.WriteAllText(prices, IO.File.ReadAllText(prices).Replace("<Field Name=""RRP_BASIC"" Type=""Number"">499</Field>", ""))
         Run(Sub()
                 Dim form = OpenOrder()
                 form.DGSeznamVyber.ClearSelection()
                 form.DGSeznamVyber.Rows(1).Selected = True
                 Assert.Equal({"8590000000021|ABC-123-021|Polo Classic|S|7|0", "8590000000022|ABC-123-022|Polo Classic|M|12|0"}, OrderUploadTests.Rows(form.DGDetail))
                 Assert.Equal("199.00", form.DetailBuyPromo.Text)
+                Assert.Equal("n/a", form.DetailRRP.Text)
                 Assert.Equal("ABC-123-02", form.LabelModel.Text)
             End Sub)
         Assert.Empty(Messages)
@@ -150,6 +154,10 @@ Public Class OrderGeneratorTests
                 Assert.Equal({"S-XL|30", "M|13"}, form.DGDetail.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(3).Value & "|" & r.Cells(4).Value))
                 form.DGDetail.Rows(0).Cells(5).Value = "2"
                 form.ButtonAddToCart.PerformClick()
+                ' The commission row's quantity edited in the order stays a commission row.
+                form.DGpolozky.Rows(0).Cells(5).Value = "4"
+                GetType(DataGridView).GetMethod("OnCellEndEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                    Invoke(form.DGpolozky, {New DataGridViewCellEventArgs(5, 0)})
                 form.TreeViewPromo.SelectedNode = form.TreeViewPromo.Nodes("BASIC@STANDARD")
                 ShowStyle(form, 0)
                 form.DGDetail.Rows(1).Cells(5).Value = "3"
@@ -170,7 +178,7 @@ Public Class OrderGeneratorTests
             Assert.Equal(pair.Item2, items(1)(pair.Item1))
         Next
         Dim library = Path.Combine(StoreDir, "sites", "INTERNAL", "objednavky")
-        Assert.Equal({"8590000000055|2|0|1002|>KOMISE< "}, OrderUploadTests.Sheet(Path.Combine(library, items(0)("FileLeafRef"))).Select(Function(r) String.Join("|", r)))
+        Assert.Equal({"8590000000055|4|0|1002|>KOMISE< "}, OrderUploadTests.Sheet(Path.Combine(library, items(0)("FileLeafRef"))).Select(Function(r) String.Join("|", r)))
         Assert.Equal({"8590000000011|3|250|1002|>FAKTURACE< "}, OrderUploadTests.Sheet(Path.Combine(library, items(1)("FileLeafRef"))).Select(Function(r) String.Join("|", r)))
         Assert.Single(Directory.GetFiles(Path.Combine(Root, "HISTORY"), "*@1002@Shop Bratislava@0.html"))
         Assert.Empty(Directory.GetFiles(Path.Combine(Root, "ORDERS")))

@@ -58,18 +58,20 @@ Public Class OrderUploadTests
                     If vyber Is Nothing Then Return False
                     vyber.RadioButton2.Checked = True
                     vyber.RadioButton300.Checked = True
+                    vyber.DateTimePickerDeliveryDate.Value = New Date(2027, 9, 20)
                     vyber.ButtonVyber.PerformClick()
                     Return True
                 End Function)
         Run(Sub()
                 Dim form = OpenUpload()
                 Assert.Equal("1300", form.DropDownButtonTypObjednavky.Text)
+                Assert.EndsWith(" - " & New Date(2027, 9, 20).ToShortDateString() & "]", form.Text)
                 Assert.Equal("001", form.DropDownButtonSklad.Text)
                 Assert.True(form.LabelVIP.Visible)
                 Assert.True(form.LabelKomise.Visible)
                 Assert.Equal({"objednavka.xlsx"}, form.Soubory.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
             End Sub)
-        Assert.Equal(New Date(2023, 10, 1), DatumExpedice)
+        Assert.Equal(New Date(2027, 9, 20), DatumExpedice)
         Assert.True(Directory.Exists(Path.Combine(Root, "HISTORY")))
     End Sub
 
@@ -304,9 +306,20 @@ Partial Public Class OrderUploadTests
                 Assert.Equal(Drawing.Color.LightGreen, form.DGdokumenty.Rows(0).DefaultCellStyle.BackColor)
                 Assert.Equal("8590000000011 ks: 5", form.DGdokumenty.Rows(1).Cells(5).Value)
             End Sub)
+        Dim boxes = Function() As String()
+                        Using book As New XLWorkbook(Path.Combine(orders, "shipment.xlsx"))
+                            Return {book.Worksheet(1).Cell("L2").GetString(), book.Worksheet(1).Cell("L3").GetString(), book.Worksheet(1).Cell("N3").GetString()}
+                        End Using
+                    End Function
+        Assert.Equal({"4", "", "12"}, boxes())
+        ' A box cell that holds text stops the next run, which then saves nothing.
         Using book As New XLWorkbook(Path.Combine(orders, "shipment.xlsx"))
-            Assert.Equal({"4", "", "12"}, {book.Worksheet(1).Cell("L2").GetString(), book.Worksheet(1).Cell("L3").GetString(), book.Worksheet(1).Cell("N3").GetString()})
+            book.Worksheet(1).Cell("L2").Value = "x"
+            book.Save()
         End Using
+        Run(Sub() Upload.ButtonAmazon.PerformClick())
+        Assert.Equal({"x", "", "12"}, boxes())
+        Assert.Equal(2, Messages.Count)
     End Sub
 
     <Fact>

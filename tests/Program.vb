@@ -12,6 +12,7 @@ Friend Module Program
         Root = Environment.GetEnvironmentVariable("SELTALIO_ROOT")
         KorenovaSlozka = Root
         strSlozkaObrazku = Root & "\ICO"
+        ConfigSettings()
         Setting("AdresaAktualizace", Environment.GetEnvironmentVariable("SELTALIO_UPDATE"))
         OnDialog = Function(f)
                        Console.WriteLine("FORM:" & f.Name)

@@ -128,10 +128,10 @@ Friend Module Ui
         Return main
     End Function
 
-    ''' <summary>Picks a file in an open-file dialog and confirms it.</summary>
+    ''' <summary>Picks a file (or opens a folder) in an open-file dialog and confirms it.</summary>
     Function ChooseFile(dialog As Form, file As String) As Boolean
         If Not dialog.GetType().FullName.Contains("CommonDialog") Then Return False
-        dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.Text.StartsWith("*")).Text = file
+        dialog.Controls.OfType(Of ComboBox)().Last(Function(c) c.GetType() Is GetType(ComboBox)).Text = file
         dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
         Return True
     End Function
@@ -178,14 +178,13 @@ Friend Module Ui
         Environment.SetEnvironmentVariable("SHAREPOINT_STORE", StoreDir)
         IO.File.WriteAllText(Path.Combine(Root, "SeltaLio.exe"), "installed")
         If noUpdate Is Nothing Then
-            ' The update check leaves its response open; each test starts the program once more.
-            Net.ServicePointManager.DefaultConnectionLimit = 1000
             Dim folder = Path.Combine(temp, "..", "no-update")
             Directory.CreateDirectory(folder)
             IO.File.WriteAllText(Path.Combine(folder, "SeltaLio.exe"), "published")
             IO.File.SetLastWriteTime(Path.Combine(folder, "SeltaLio.exe"), Now.AddYears(-1))
             noUpdate = Serve(folder) & "SeltaLio.exe"
         End If
+        ConfigSettings()
         Setting("AdresaAktualizace", noUpdate)
         KorenovaSlozka = Root
         strSlozkaObrazku = Root & "\ICO"
@@ -245,6 +244,13 @@ Friend Module Ui
             Application.DoEvents()
             Thread.Sleep(20)
         Loop
+    End Sub
+
+    ''' <summary>The program's settings as src/App.config, the start's config file, holds them (the accounts among them).</summary>
+    Sub ConfigSettings()
+        For Each s In XDocument.Load(Path.Combine(RepoDir, "src", "App.config")).Descendants("setting")
+            Setting(s.@name, s.<value>.Value)
+        Next
     End Sub
 
     ''' <summary>Points the program's setting at a value, as the start's config file does.</summary>

@@ -3,15 +3,15 @@ Imports SeltaLio
 ''' <summary>FormUvod's jobs: start, update check, sign-in and language, records, invoices, INI.</summary>
 Public Class UvodTests
 
-    ''' <summary>An update server whose SeltaLio.exe is newer or older than the one in the root.</summary>
-    Private Shared Sub UpdateServer(newer As Boolean)
+    ''' <summary>An update server whose SeltaLio.exe (or .txt, served as text) is newer or older than the one in the root.</summary>
+    Private Shared Sub UpdateServer(newer As Boolean, Optional extension As String = ".exe")
         Dim folder = Path.Combine(Root, "..", "update")
         Directory.CreateDirectory(folder)
-        For Each name In {"SeltaLio.exe", "SeltaLioAktualizace.exe"}
+        For Each name In {"SeltaLio" & extension, "SeltaLioAktualizace" & extension}
             IO.File.WriteAllText(Path.Combine(folder, name), "published " & name)
             IO.File.SetLastWriteTime(Path.Combine(folder, name), Now.AddDays(If(newer, 1, -1)))
         Next
-        Setting("AdresaAktualizace", Serve(folder) & "SeltaLio.exe")
+        Setting("AdresaAktualizace", Serve(folder) & "SeltaLio" & extension)
     End Sub
 
     Private Shared Sub WriteIni(name As String, ParamArray lines As String())
@@ -34,6 +34,11 @@ Public Class UvodTests
             End Sub)
         Assert.Empty(Messages)
         Assert.False(IO.File.Exists(Path.Combine(Root, "NewVersion.exe")))
+        ' The service accounts come from the config file; the program holds none of them.
+        Dim program = BitConverter.ToString(IO.File.ReadAllBytes(GetType(FormUvod).Assembly.Location))
+        For Each account In {"user@company.example", "<password>", "user@tenant.example", "YOUR_PASSWORD", "<username>", "<PASSWORD>"}
+            Assert.DoesNotContain(BitConverter.ToString(Text.Encoding.Unicode.GetBytes(account)), program)
+        Next
     End Sub
 
     <Fact>
@@ -47,6 +52,10 @@ Public Class UvodTests
         Assert.True(fceKontrolaAktualizace(Global.SeltaLio.My.MySettings.Default.AdresaAktualizace))
         Assert.Equal("published SeltaLio.exe", IO.File.ReadAllText(Path.Combine(Root, "NewVersion.exe")))
         Assert.Equal("published SeltaLioAktualizace.exe", IO.File.ReadAllText(Path.Combine(Root, "SeltaLioAktualizace.exe")))
+
+        UpdateServer(newer:=True, extension:=".txt")
+        Assert.False(fceKontrolaAktualizace(Global.SeltaLio.My.MySettings.Default.AdresaAktualizace))
+        Assert.False(IO.File.Exists(Path.Combine(Root, "NewVersion.exe")))
     End Sub
 
     <Theory>
@@ -150,7 +159,13 @@ Public Class UvodTests
         NewRoot("SeltaLio.ini")
         Dim chosen = Path.Combine(Root, "..", "Laden Wien.ini")
         IO.File.WriteAllLines(chosen, {"odberatel:Laden Wien,shop@partner.example,Heslo123", "klic_odb:1003", "kod_ceny:NVC"})
-        OnDialog = Function(f) ChooseFile(f, chosen)
+        OnDialog = Function(f)
+                       ' In the chosen file's folder the dialog lists it among the INI files.
+                       ChooseFile(f, Path.GetDirectoryName(chosen))
+                       Application.DoEvents()
+                       Assert.Contains("Laden Wien.ini", f.Controls.OfType(Of ListView)().Single().Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+                       Return ChooseFile(f, chosen)
+                   End Function
         Run(Sub()
                 Dim main = StartProgram()
                 main.ButtonUpdateINI.PerformClick()
