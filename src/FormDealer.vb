@@ -460,99 +460,100 @@ Public Class FormDealer
             ' SecurityProtocol is process-wide, so this applies to every later connection in the
             ' application.
             ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
-            Dim ctx As ClientContext = New ClientContext("https://company.sharepoint.example/sites/FLOAT")
-            ctx.Credentials = New SharePointOnlineCredentials(strUserName, secureString)
+            Using ctx As ClientContext = New ClientContext("https://company.sharepoint.example/sites/FLOAT")
+                ctx.Credentials = New SharePointOnlineCredentials(strUserName, secureString)
 
-            Dim oWebsite As Web = ctx.Web
-            ctx.Load(oWebsite)
-            ctx.ExecuteQuery()
-            Dim oList_zakaznici As List = oWebsite.Lists.GetByTitle("KONTAKTY")
-
-            With DG_ZAKAZNICI_KOMPLET_AKTIVNI
-                ' The commission column is only shown for OrderGenerator, which also reads it at
-                ' 720.
-                If strVybranaAplikace <> "OrderGenerator" Then .Columns(6).Visible = False
-                .Visible = False
-                .Rows.Clear()
-
-                ' The dealer ID is escaped so characters such as & or < cannot break the CAML XML.
-                CQdotaz.ViewXml = "<View><Query><Where><Eq><FieldRef Name='DEALER_ID' /><Value Type='Number'>" + SecurityElement.Escape(strDealerID) + "</Value></Eq></Where></Query></View>"
-                PolozkySeznamu = oList_zakaznici.GetItems(CQdotaz)
-                ctx.Load(PolozkySeznamu)
+                Dim oWebsite As Web = ctx.Web
+                ctx.Load(oWebsite)
                 ctx.ExecuteQuery()
+                Dim oList_zakaznici As List = oWebsite.Lists.GetByTitle("KONTAKTY")
 
-                LabelNumberPartners.Text = PolozkySeznamu.Count
-                For Each oListItem As ListItem In PolozkySeznamu
-                    ' The element order must match the grid columns: 0 shop name, 1 billing name,
-                    ' 2 city, 3 partner key, 4 price code, 5 unpaid count, 6 commission, 7
-                    ' discount. Other handlers read cells 0, 3, 4, 5 and 6 by index. "?" in column
-                    ' 5 is replaced with the real count below.
-                    Dim ArrayZakaznici() As String = {oListItem("NAZEV"),
-                                                      oListItem("FAK_FIRMA"),
-                                                      oListItem("DOD_MESTO"),
-                                                      oListItem("KLIC_ODB"),
-                                                      oListItem("KOD_CENY"),
-                                                      "?",
-                                                      oListItem("SP_KOMISE"),
-                                                      oListItem("SLEVA")}
-                    With .Rows(.Rows.Add(ArrayZakaznici))
-                        ' A commission flag of Nothing converts to False, so such a row keeps the
-                        ' default style.
-                        If oListItem("SP_KOMISE") Then
-                            .DefaultCellStyle.Font = New Font("Segoe UI", 12, FontStyle.Bold)
-                            .DefaultCellStyle.BackColor = Color.LightGray
-                        End If
+                With DG_ZAKAZNICI_KOMPLET_AKTIVNI
+                    ' The commission column is only shown for OrderGenerator, which also reads it at
+                    ' 720.
+                    If strVybranaAplikace <> "OrderGenerator" Then .Columns(6).Visible = False
+                    .Visible = False
+                    .Rows.Clear()
 
-                        ' The row Tag keeps the partner key independently of sorting or column
-                        ' changes.
-                        .Tag = oListItem("KLIC_ODB")
-                    End With
-                Next
-                ' Sorting happens before counting; counts are looked up per row, so the order of
-                ' rows does not affect them.
-                .Sort(.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
+                    ' The dealer ID is escaped so characters such as & or < cannot break the CAML XML.
+                    CQdotaz.ViewXml = "<View><Query><Where><Eq><FieldRef Name='DEALER_ID' /><Value Type='Number'>" + SecurityElement.Escape(strDealerID) + "</Value></Eq></Where></Query></View>"
+                    PolozkySeznamu = oList_zakaznici.GetItems(CQdotaz)
+                    ctx.Load(PolozkySeznamu)
+                    ctx.ExecuteQuery()
 
-                ' Invoices are read through SharepointContext, not the FLOAT ctx used for the
-                ' partner list above. The CAML types DEALER_ID as Number in one list and Dealer_ID
-                ' as Text in the other.
-                oList_zakaznici = SharepointContext.Web.Lists.GetByTitle("B2B_unpaid_invoices")
-                Dim Dotaz As String = "<View><Query><Where>" &
-                           "<Eq><FieldRef Name='Dealer_ID' /><Value Type='Text'>" + SecurityElement.Escape(strDealerID) + "</Value></Eq>" &
-                           "</Where><OrderBy><FieldRef Name='Customer' Ascending='True' />" &
-                           "</OrderBy></Query></View>"
-                CQdotaz.ViewXml = Dotaz
-                PolozkySeznamu = oList_zakaznici.GetItems(CQdotaz)
-
-                SharepointContext.Load(PolozkySeznamu)
-                SharepointContext.ExecuteQuery()
-
-                ' One step per row, so the bar reaches exactly its maximum at the last row. With
-                ' no rows the loop never runs.
-                ProgressBar.Maximum = .Rows.Count
-                For Each row As DataGridViewRow In .Rows
-                    Dim barvaRadku As System.Drawing.Color = Color.Black
-                    intPocetNezaplacenychFaktur = 0
-                    ProgressBar.Value += 1
+                    LabelNumberPartners.Text = PolozkySeznamu.Count
                     For Each oListItem As ListItem In PolozkySeznamu
-                        ' Invoices are matched to a row by partner key (column 3), not by name.
-                        If oListItem("KLIC_ODB") = row.Cells(3).Value Then
-                            intPocetNezaplacenychFaktur += 1
-                            ' Once any matching invoice is more than 30 days past due, the row
-                            ' stays red. Otherwise any match makes it goldenrod, and with no match
-                            ' it stays black. For example, due values 10, 45 and 5 give goldenrod,
-                            ' then red, then no change; the count is 3.
-                            If barvaRadku <> Color.Red Then
-                                barvaRadku = If(CInt(oListItem("After_due_date")) > 30, Color.Red, Color.Goldenrod)
+                        ' The element order must match the grid columns: 0 shop name, 1 billing name,
+                        ' 2 city, 3 partner key, 4 price code, 5 unpaid count, 6 commission, 7
+                        ' discount. Other handlers read cells 0, 3, 4, 5 and 6 by index. "?" in column
+                        ' 5 is replaced with the real count below.
+                        Dim ArrayZakaznici() As String = {oListItem("NAZEV"),
+                                                          oListItem("FAK_FIRMA"),
+                                                          oListItem("DOD_MESTO"),
+                                                          oListItem("KLIC_ODB"),
+                                                          oListItem("KOD_CENY"),
+                                                          "?",
+                                                          oListItem("SP_KOMISE"),
+                                                          oListItem("SLEVA")}
+                        With .Rows(.Rows.Add(ArrayZakaznici))
+                            ' A commission flag of Nothing converts to False, so such a row keeps the
+                            ' default style.
+                            If oListItem("SP_KOMISE") Then
+                                .DefaultCellStyle.Font = New Font("Segoe UI", 12, FontStyle.Bold)
+                                .DefaultCellStyle.BackColor = Color.LightGray
                             End If
-                        End If
-                    Next
 
-                    row.DefaultCellStyle.ForeColor = barvaRadku
-                    row.Cells(5).Value = intPocetNezaplacenychFaktur
-                    ' Lets the grid and progress bar repaint during the per-row loop.
-                    Application.DoEvents()
-                Next
-            End With
+                            ' The row Tag keeps the partner key independently of sorting or column
+                            ' changes.
+                            .Tag = oListItem("KLIC_ODB")
+                        End With
+                    Next
+                    ' Sorting happens before counting; counts are looked up per row, so the order of
+                    ' rows does not affect them.
+                    .Sort(.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
+
+                    ' Invoices are read through SharepointContext, not the FLOAT ctx used for the
+                    ' partner list above. The CAML types DEALER_ID as Number in one list and Dealer_ID
+                    ' as Text in the other.
+                    oList_zakaznici = SharepointContext.Web.Lists.GetByTitle("B2B_unpaid_invoices")
+                    Dim Dotaz As String = "<View><Query><Where>" &
+                               "<Eq><FieldRef Name='Dealer_ID' /><Value Type='Text'>" + SecurityElement.Escape(strDealerID) + "</Value></Eq>" &
+                               "</Where><OrderBy><FieldRef Name='Customer' Ascending='True' />" &
+                               "</OrderBy></Query></View>"
+                    CQdotaz.ViewXml = Dotaz
+                    PolozkySeznamu = oList_zakaznici.GetItems(CQdotaz)
+
+                    SharepointContext.Load(PolozkySeznamu)
+                    SharepointContext.ExecuteQuery()
+
+                    ' One step per row, so the bar reaches exactly its maximum at the last row. With
+                    ' no rows the loop never runs.
+                    ProgressBar.Maximum = .Rows.Count
+                    For Each row As DataGridViewRow In .Rows
+                        Dim barvaRadku As System.Drawing.Color = Color.Black
+                        intPocetNezaplacenychFaktur = 0
+                        ProgressBar.Value += 1
+                        For Each oListItem As ListItem In PolozkySeznamu
+                            ' Invoices are matched to a row by partner key (column 3), not by name.
+                            If oListItem("KLIC_ODB") = row.Cells(3).Value Then
+                                intPocetNezaplacenychFaktur += 1
+                                ' Once any matching invoice is more than 30 days past due, the row
+                                ' stays red. Otherwise any match makes it goldenrod, and with no match
+                                ' it stays black. For example, due values 10, 45 and 5 give goldenrod,
+                                ' then red, then no change; the count is 3.
+                                If barvaRadku <> Color.Red Then
+                                    barvaRadku = If(CInt(oListItem("After_due_date")) > 30, Color.Red, Color.Goldenrod)
+                                End If
+                            End If
+                        Next
+
+                        row.DefaultCellStyle.ForeColor = barvaRadku
+                        row.Cells(5).Value = intPocetNezaplacenychFaktur
+                        ' Lets the grid and progress bar repaint during the per-row loop.
+                        Application.DoEvents()
+                    Next
+                End With
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical + vbOKOnly, "subZjistitObsahSeznamuPodleDealerID_FLOAT_KONTAKTY")

@@ -64,7 +64,8 @@ Public Class FormFaktury
         If e.RowIndex = -1 Then Exit Sub
         If e.ColumnIndex = 6 Then
             ' A new picker is placed over the cell on every entry into column 6, and the handlers
-            ' attach to that new one.
+            ' attach to that new one; the previous one is released.
+            DateTimePicker1.Dispose()
             DateTimePicker1 = New DateTimePicker
             DGInvoices.Controls.Add(DateTimePicker1)
             DateTimePicker1.Format = DateTimePickerFormat.Short
@@ -81,6 +82,8 @@ Public Class FormFaktury
         DGInvoices.CurrentCell.Value = DateTimePicker1.Text.ToString()
     End Sub
     Private Sub DateTimePickerClose(sender As Object, e As EventArgs)
+        ' The date picked is written even when it is the one shown, which changes no text.
+        DateTimePickerChange(sender, e)
         DateTimePicker1.Visible = False
     End Sub
 

@@ -178,6 +178,7 @@ Public Class FormImagesGenerator
             Dim sourceFolderName As String
             Dim sourceFolder As String
             Dim outputFile As String
+            Dim bolVseStazeno As Boolean = True
 
             Me.Cursor = Cursors.WaitCursor
 
@@ -221,6 +222,8 @@ Public Class FormImagesGenerator
                     End If
                     Directory.CreateDirectory(strSlozkaObrazku)
                     strCestaOZIP = fceStahnoutArchiv(PolozkaListView.Tag, sourceFolderName, strSlozkaObrazku)
+                    ' A failed item has been reported, and the export is then not reported whole.
+                    If strCestaOZIP Is Nothing Then bolVseStazeno = False
 
                 End If
             Next
@@ -235,7 +238,7 @@ Public Class FormImagesGenerator
             subGenerateHTML(outputFile, bolPouzeOznacene)
             LinkLabelHTMLfile.Text = If(PrelozitDoCZ, "Ukázat seznam stažených položek", "Show list of downloaded items")
 
-            MsgBox(If(PrelozitDoCZ, "Všechny položky úspěšně staženy.", "All items downloaded successfully."), vbOKOnly + vbInformation, "SELTALIO")
+            If bolVseStazeno Then MsgBox(If(PrelozitDoCZ, "Všechny položky úspěšně staženy.", "All items downloaded successfully."), vbOKOnly + vbInformation, "SELTALIO")
 
             Process.Start("file:///" & KorenovaSlozka & "/IMAGES/export.html")
         Catch ex As Exception
@@ -299,9 +302,9 @@ Public Class FormImagesGenerator
                     bolModel = True
                 Else
                     ' The model filter compares only the text after the first hyphen of the item
-                    ' name, so "AB-1234-X" is tested as "1234". A name without a hyphen makes
-                    ' Split(...)(1) throw, and the outer Catch then ends the whole filter pass.
-                    bolModel = If(PolozkaListView.SubItems(0).Text.Split("-")(1).StartsWith(strStyle), True, False)
+                    ' name, so "AB-1234-X" is tested as "1234". A name without a hyphen has no
+                    ' model and does not match.
+                    bolModel = If(If(PolozkaListView.SubItems(0).Text.Split("-").ElementAtOrDefault(1), "").StartsWith(strStyle), True, False)
                 End If
 
                 If bolKategorie And bolSezona And bolModel Then
@@ -520,6 +523,7 @@ Public Class FormImagesGenerator
                     responseStream.Close()
                 End Using
             End If
+            response.Close()
 
             strJmenoCSVsouboru = strCestaZip.Replace(".zip", ".csv")
             If IO.File.Exists(strJmenoCSVsouboru) Then
@@ -561,6 +565,7 @@ Public Class FormImagesGenerator
 
             Return strCestaZip
         Catch ex As Exception
+            If CSVsoubor IsNot Nothing Then CSVsoubor.Close()
             MsgBox(ex.Message & vbNewLine & strCisloSortimentu & vbNewLine & URLzdroje, MsgBoxStyle.Critical, "Chyba - fceStahnoutArchiv")
         End Try
     End Function

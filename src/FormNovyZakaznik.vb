@@ -80,44 +80,45 @@ Public Class FormNovyZakaznik
             ' This setting is process-wide, so every later connection in the application uses TLS
             ' 1.2. It must be set before the first request below.
             Net.ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Tls12
-            Dim OnlineContext As New Microsoft.SharePoint.Client.ClientContext("https://tenant.sharepoint.example/sites/FLOAT")
-            OnlineContext.Credentials = New Microsoft.SharePoint.Client.SharePointOnlineCredentials(CurrentUSER, SecurePassword)
-            Dim WebOnline As Microsoft.SharePoint.Client.Web = OnlineContext.Web
-            OnlineContext.Load(WebOnline)
-            OnlineContext.ExecuteQuery()
-            Dim Seznam As Microsoft.SharePoint.Client.List = WebOnline.Lists.GetByTitle("KONTAKTY")
-            ' Exact match on the Number field KLIC_ODB. For example, Tag "123" produces <Value
-            ' Type='Number'>123</Value>.
-            CQdotaz.ViewXml = "<View><Query><Where><Eq><FieldRef Name='KLIC_ODB' /><Value Type='Number'>" & CInt(Tag) & "</Value></Eq></Where></Query></View>"
-            PolozkySeznamu = Seznam.GetItems(CQdotaz)
-            OnlineContext.Load(PolozkySeznamu)
-            OnlineContext.ExecuteQuery()
-            CheckBoxPrimaryContact.Checked = True
-            ' Only the first matching row is shown. With no match, index 0 throws, the error is
-            ' reported, and the fields stay cleared. Trim turns a missing value into "".
-            TextBoxShopName.Text = Trim(PolozkySeznamu(0)("NAZEV"))
-            TextBoxPerson.Text = Trim(PolozkySeznamu(0)("OSOBA"))
-            TextBoxCompanyInvName.Text = PolozkySeznamu(0)("FAK_FIRMA")
-            TextBoxAddress.Text = Trim(PolozkySeznamu(0)("FAK_ULICE"))
-            TextBoxTown.Text = Trim(PolozkySeznamu(0)("FAK_MESTO"))
-            TextBoxZip.Text = Trim(PolozkySeznamu(0)("FAK_PSC"))
-            TextBoxCountryBilling.Text = Trim(PolozkySeznamu(0)("FAK_ZEM"))
-            TextBoxPhone.Text = Trim(PolozkySeznamu(0)("FAK_TEL"))
-            TextBoxEmail.Text = Trim(PolozkySeznamu(0)("FAK_EMAIL"))
-            TextBoxVAT.Text = Trim(PolozkySeznamu(0)("DIC"))
+            Using OnlineContext As New Microsoft.SharePoint.Client.ClientContext("https://tenant.sharepoint.example/sites/FLOAT")
+                OnlineContext.Credentials = New Microsoft.SharePoint.Client.SharePointOnlineCredentials(CurrentUSER, SecurePassword)
+                Dim WebOnline As Microsoft.SharePoint.Client.Web = OnlineContext.Web
+                OnlineContext.Load(WebOnline)
+                OnlineContext.ExecuteQuery()
+                Dim Seznam As Microsoft.SharePoint.Client.List = WebOnline.Lists.GetByTitle("KONTAKTY")
+                ' Exact match on the Number field KLIC_ODB. For example, Tag "123" produces <Value
+                ' Type='Number'>123</Value>.
+                CQdotaz.ViewXml = "<View><Query><Where><Eq><FieldRef Name='KLIC_ODB' /><Value Type='Number'>" & CInt(Tag) & "</Value></Eq></Where></Query></View>"
+                PolozkySeznamu = Seznam.GetItems(CQdotaz)
+                OnlineContext.Load(PolozkySeznamu)
+                OnlineContext.ExecuteQuery()
+                CheckBoxPrimaryContact.Checked = True
+                ' Only the first matching row is shown. With no match, index 0 throws, the error is
+                ' reported, and the fields stay cleared. Trim turns a missing value into "".
+                TextBoxShopName.Text = Trim(PolozkySeznamu(0)("NAZEV"))
+                TextBoxPerson.Text = Trim(PolozkySeznamu(0)("OSOBA"))
+                TextBoxCompanyInvName.Text = PolozkySeznamu(0)("FAK_FIRMA")
+                TextBoxAddress.Text = Trim(PolozkySeznamu(0)("FAK_ULICE"))
+                TextBoxTown.Text = Trim(PolozkySeznamu(0)("FAK_MESTO"))
+                TextBoxZip.Text = Trim(PolozkySeznamu(0)("FAK_PSC"))
+                TextBoxCountryBilling.Text = Trim(PolozkySeznamu(0)("FAK_ZEM"))
+                TextBoxPhone.Text = Trim(PolozkySeznamu(0)("FAK_TEL"))
+                TextBoxEmail.Text = Trim(PolozkySeznamu(0)("FAK_EMAIL"))
+                TextBoxVAT.Text = Trim(PolozkySeznamu(0)("DIC"))
 
-            TextBoxSD_Company.Text = Trim(PolozkySeznamu(0)("DOD_FIRMA"))
-            TextBoxSD_Address.Text = Trim(PolozkySeznamu(0)("DOD_ULICE"))
-            TextBoxSD_Town.Text = Trim(PolozkySeznamu(0)("DOD_MESTO"))
-            TextBoxSD_ZIP.Text = Trim(PolozkySeznamu(0)("DOD_PSC"))
-            TextBoxCountryShiping.Text = Trim(PolozkySeznamu(0)("DOD_ZEM"))
+                TextBoxSD_Company.Text = Trim(PolozkySeznamu(0)("DOD_FIRMA"))
+                TextBoxSD_Address.Text = Trim(PolozkySeznamu(0)("DOD_ULICE"))
+                TextBoxSD_Town.Text = Trim(PolozkySeznamu(0)("DOD_MESTO"))
+                TextBoxSD_ZIP.Text = Trim(PolozkySeznamu(0)("DOD_PSC"))
+                TextBoxCountryShiping.Text = Trim(PolozkySeznamu(0)("DOD_ZEM"))
 
-            ' The label shows the size of the discount without its sign, so -15 shows as "Discount
-            ' 15%". It is only shown while the form itself is Enabled.
-            If PolozkySeznamu(0)("SLEVA") <> 0 Then
-                LabelDiscount.Visible = Enabled
-                LabelDiscount.Text = If(PrelozitDoCZ, "Sleva ", "Discount ") & Math.Abs(PolozkySeznamu(0)("SLEVA")) & "%"
-            End If
+                ' The label shows the size of the discount without its sign, so -15 shows as "Discount
+                ' 15%". It is only shown while the form itself is Enabled.
+                If PolozkySeznamu(0)("SLEVA") <> 0 Then
+                    LabelDiscount.Visible = Enabled
+                    LabelDiscount.Text = If(PrelozitDoCZ, "Sleva ", "Discount ") & Math.Abs(PolozkySeznamu(0)("SLEVA")) & "%"
+                End If
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "subZjistitObsahSeznamuByznysKONTAKTY")
         End Try

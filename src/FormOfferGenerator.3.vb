@@ -68,108 +68,109 @@ Partial Public Class FormOfferGenerator
             ' The layout and the rows above row 2 come from the template, and only cells from row
             ' 2 down are filled here.
             FileCopy(Application.StartupPath & "\OFFER_TEMPLATE.xlsx", strSoubor)
-            Dim workbook = New XLWorkbook(strSoubor)
-            Dim cislo_radku, cislo_radku_obrazky As Integer
-            Dim workSheet = workbook.Worksheets(0)
-            Dim radek As DataGridViewRow
-            Dim Text_OptionalNote As String = TextBoxOptionalNote.Text
-            For Each radek In DGpolozky.Rows
-                If radek.DefaultCellStyle.BackColor = Color.Green Then
-                    ' Each green row opens a group of two rows, a header at cislo_radku and the
-                    ' picture/data row right after it. From 0 that gives headers at 2, 4, 6 and
-                    ' data at 3, 5, 7.
-                    cislo_radku = cislo_radku + 2
-                    workSheet.Range("B" & CStr(cislo_radku) & ":H" & CStr(cislo_radku)).Merge()
-                    workSheet.Cell("B" & CStr(cislo_radku)).Value = radek.Cells(2).Value 'cislo kolekce
-                    workSheet.Cell("B" & CStr(cislo_radku)).Style.Alignment.Horizontal = XLAlignmentHorizontalValues.Left
-                    workSheet.Row(cislo_radku).Style.Fill.BackgroundColor = XLColor.Lime
-                    cislo_radku_obrazky = cislo_radku + 1
-                    Obrazek = Image.FromFile(IO.Path.GetFullPath(radek.Cells(0).Tag))
-                    workSheet.Row(cislo_radku_obrazky).Height = 40 'nastaveni vysky radku
-                    ' Picture names must be unique in the sheet. The row number prefix keeps them
-                    ' distinct when the same style appears twice.
-                    workSheet.AddPicture(Obrazek, cislo_radku_obrazky.ToString & radek.Cells(1).Value).MoveTo(workSheet.Cell("A" & CStr(cislo_radku_obrazky)))
-                    workSheet.Cell("B" & CStr(cislo_radku_obrazky)).Value = radek.Cells(1).Value 'styl
-                    workSheet.Cell("C" & CStr(cislo_radku_obrazky)).Value = radek.Tag 'rozmer
-                    workSheet.Cell("D" & CStr(cislo_radku_obrazky)).Value = radek.Cells(3).Value 'potisk
-                    workSheet.Cell("E" & CStr(cislo_radku_obrazky)).Value = tl8.Tag 'sklad
-                    ' The comma is replaced by a dot so the value is written with a dot as the
-                    ' decimal separator.
-                    workSheet.Cell("F" & CStr(cislo_radku_obrazky)).Value = Replace(radek.Cells(6).Value, ",", ".") 'price
-                    workSheet.Cell("G" & CStr(cislo_radku_obrazky)).Value = Replace(radek.Cells(7).Value, ",", ".") 'zlava
-                    workSheet.Cell("H" & CStr(cislo_radku_obrazky)).Value = Replace(radek.Cells(8).Value, ",", ".") 'RRP
-                    'Text_OptionalNote
-                    workSheet.Cell("U" & CStr(cislo_radku_obrazky)).Value = Text_OptionalNote
-                    'SOUCTOVE SLOUPCE
-                    bunkaA = workSheet.Cell("V" & CStr(cislo_radku_obrazky))
-                    ' V adds the size quantities I–T of this row, and W multiplies that count by
-                    ' column G.
-                    bunkaA.FormulaA1 = "=SUM(I" & CStr(cislo_radku_obrazky) & ":T" & CStr(cislo_radku_obrazky) & ")"
+            Using workbook = New XLWorkbook(strSoubor)
+                Dim cislo_radku, cislo_radku_obrazky As Integer
+                Dim workSheet = workbook.Worksheets(0)
+                Dim radek As DataGridViewRow
+                Dim Text_OptionalNote As String = TextBoxOptionalNote.Text
+                For Each radek In DGpolozky.Rows
+                    If radek.DefaultCellStyle.BackColor = Color.Green Then
+                        ' Each green row opens a group of two rows, a header at cislo_radku and the
+                        ' picture/data row right after it. From 0 that gives headers at 2, 4, 6 and
+                        ' data at 3, 5, 7.
+                        cislo_radku = cislo_radku + 2
+                        workSheet.Range("B" & CStr(cislo_radku) & ":H" & CStr(cislo_radku)).Merge()
+                        workSheet.Cell("B" & CStr(cislo_radku)).Value = radek.Cells(2).Value 'cislo kolekce
+                        workSheet.Cell("B" & CStr(cislo_radku)).Style.Alignment.Horizontal = XLAlignmentHorizontalValues.Left
+                        workSheet.Row(cislo_radku).Style.Fill.BackgroundColor = XLColor.Lime
+                        cislo_radku_obrazky = cislo_radku + 1
+                        Obrazek = Image.FromFile(IO.Path.GetFullPath(radek.Cells(0).Tag))
+                        workSheet.Row(cislo_radku_obrazky).Height = 40 'nastaveni vysky radku
+                        ' Picture names must be unique in the sheet. The row number prefix keeps them
+                        ' distinct when the same style appears twice.
+                        workSheet.AddPicture(Obrazek, cislo_radku_obrazky.ToString & radek.Cells(1).Value).MoveTo(workSheet.Cell("A" & CStr(cislo_radku_obrazky)))
+                        workSheet.Cell("B" & CStr(cislo_radku_obrazky)).Value = radek.Cells(1).Value 'styl
+                        workSheet.Cell("C" & CStr(cislo_radku_obrazky)).Value = radek.Tag 'rozmer
+                        workSheet.Cell("D" & CStr(cislo_radku_obrazky)).Value = radek.Cells(3).Value 'potisk
+                        workSheet.Cell("E" & CStr(cislo_radku_obrazky)).Value = tl8.Tag 'sklad
+                        ' The comma is replaced by a dot so the value is written with a dot as the
+                        ' decimal separator.
+                        workSheet.Cell("F" & CStr(cislo_radku_obrazky)).Value = Replace(radek.Cells(6).Value, ",", ".") 'price
+                        workSheet.Cell("G" & CStr(cislo_radku_obrazky)).Value = Replace(radek.Cells(7).Value, ",", ".") 'zlava
+                        workSheet.Cell("H" & CStr(cislo_radku_obrazky)).Value = Replace(radek.Cells(8).Value, ",", ".") 'RRP
+                        'Text_OptionalNote
+                        workSheet.Cell("U" & CStr(cislo_radku_obrazky)).Value = Text_OptionalNote
+                        'SOUCTOVE SLOUPCE
+                        bunkaA = workSheet.Cell("V" & CStr(cislo_radku_obrazky))
+                        ' V adds the size quantities I–T of this row, and W multiplies that count by
+                        ' column G.
+                        bunkaA.FormulaA1 = "=SUM(I" & CStr(cislo_radku_obrazky) & ":T" & CStr(cislo_radku_obrazky) & ")"
 
-                    'net value
-                    bunkaA = workSheet.Cell("W" & CStr(cislo_radku_obrazky))
-                    bunkaA.FormulaA1 = ("=V" & CStr(cislo_radku_obrazky) & "*G" & CStr(cislo_radku_obrazky) & "")
+                        'net value
+                        bunkaA = workSheet.Cell("W" & CStr(cislo_radku_obrazky))
+                        bunkaA.FormulaA1 = ("=V" & CStr(cislo_radku_obrazky) & "*G" & CStr(cislo_radku_obrazky) & "")
 
-                Else  ' velikosti s pocty
-                    ' When the order type is "0", the column 5 value is appended in brackets to
-                    ' the size name.
-                    Dim jmeno_velikost As String = "'" & radek.Cells(4).Value.ToString & If(DropDownButtonTypObjednavky.Text = "0", " [" & radek.Cells(5).Value & "]", "")
-                    Dim posledni_novy_string As String = radek.Cells(2).Value.ToString  'chybejici sloupec ... 4XL,5XL,S-XL,NS
-                    ' The last character of column 2 picks the size column. "0"–"9" map to I–R,
-                    ' "A" to S and "." to T. Any other character writes nothing. The label goes in
-                    ' the group row, and a starting quantity of 0 goes in the picture row below
-                    ' it.
-                    Select Case posledni_novy_string.Last.ToString
-                        Case "0"
-                            workSheet.Cell("I" & CStr(cislo_radku)).Value = jmeno_velikost   'velikost XS
-                            workSheet.Cell("I" & CStr(cislo_radku_obrazky)).Value = 0
-                        Case "1"
-                            workSheet.Cell("J" & CStr(cislo_radku)).Value = jmeno_velikost   'velikost S
-                            workSheet.Cell("J" & CStr(cislo_radku_obrazky)).Value = 0
-                        Case "2"
-                            workSheet.Cell("K" & CStr(cislo_radku)).Value = jmeno_velikost   'velikost M
-                            workSheet.Cell("K" & CStr(cislo_radku_obrazky)).Value = 0
-                        Case "3"
-                            workSheet.Cell("L" & CStr(cislo_radku)).Value = jmeno_velikost   'velikost L
-                            workSheet.Cell("L" & CStr(cislo_radku_obrazky)).Value = 0
-                        Case "4"
-                            workSheet.Cell("M" & CStr(cislo_radku)).Value = jmeno_velikost   'velikost XL
-                            workSheet.Cell("M" & CStr(cislo_radku_obrazky)).Value = 0
-                        Case "5"
-                            workSheet.Cell("N" & CStr(cislo_radku)).Value = jmeno_velikost   'velikost XXL
-                            workSheet.Cell("N" & CStr(cislo_radku_obrazky)).Value = 0
-                        Case "6"
-                            workSheet.Cell("O" & CStr(cislo_radku)).Value = jmeno_velikost   'velikost XXXL
-                            workSheet.Cell("O" & CStr(cislo_radku_obrazky)).Value = 0
-                        Case "7"
-                            workSheet.Cell("P" & CStr(cislo_radku)).Value = jmeno_velikost   'velikost XXXXL
-                            workSheet.Cell("P" & CStr(cislo_radku_obrazky)).Value = 0
-                        Case "8"
-                            workSheet.Cell("Q" & CStr(cislo_radku)).Value = jmeno_velikost   '1XL
-                            workSheet.Cell("Q" & CStr(cislo_radku_obrazky)).Value = 0
-                        Case "9"
-                            workSheet.Cell("R" & CStr(cislo_radku)).Value = jmeno_velikost   '2XL
-                            workSheet.Cell("R" & CStr(cislo_radku_obrazky)).Value = 0
-                        Case "A"
-                            workSheet.Cell("S" & CStr(cislo_radku)).Value = jmeno_velikost   '5XL
-                            workSheet.Cell("S" & CStr(cislo_radku_obrazky)).Value = 0
-                        Case "."
-                            workSheet.Cell("T" & CStr(cislo_radku)).Value = jmeno_velikost    'velikost S-XL
-                            workSheet.Cell("T" & CStr(cislo_radku_obrazky)).Value = 0
-                    End Select
-                End If
-            Next radek
-            ' Totals go one row below the last data row. With data rows 3, 5 and 7, V8 gets
-            ' =SUM(V3:V7). Header rows in between hold nothing in V or W.
-            bunkaA = workSheet.Cell("V" & CStr(cislo_radku_obrazky + 1))
-            bunkaA.FormulaA1 = "=SUM(V3:V" & CStr(cislo_radku_obrazky) & ")"
-            bunkaA = workSheet.Cell("W" & CStr(cislo_radku_obrazky + 1))
-            bunkaA.FormulaA1 = "=SUM(W3:W" & CStr(cislo_radku_obrazky) & ")"
-            workSheet.Style.Font.FontSize = 10
-            workSheet.Style.Font.FontName = "Arial"
-            workSheet.Style.Alignment.Vertical = XLAlignmentVerticalValues.Center   'zmeny centrovat vsechny texty ve workSheet
+                    Else  ' velikosti s pocty
+                        ' When the order type is "0", the column 5 value is appended in brackets to
+                        ' the size name.
+                        Dim jmeno_velikost As String = "'" & radek.Cells(4).Value.ToString & If(DropDownButtonTypObjednavky.Text = "0", " [" & radek.Cells(5).Value & "]", "")
+                        Dim posledni_novy_string As String = radek.Cells(2).Value.ToString  'chybejici sloupec ... 4XL,5XL,S-XL,NS
+                        ' The last character of column 2 picks the size column. "0"–"9" map to I–R,
+                        ' "A" to S and "." to T. Any other character writes nothing. The label goes in
+                        ' the group row, and a starting quantity of 0 goes in the picture row below
+                        ' it.
+                        Select Case posledni_novy_string.Last.ToString
+                            Case "0"
+                                workSheet.Cell("I" & CStr(cislo_radku)).Value = jmeno_velikost   'velikost XS
+                                workSheet.Cell("I" & CStr(cislo_radku_obrazky)).Value = 0
+                            Case "1"
+                                workSheet.Cell("J" & CStr(cislo_radku)).Value = jmeno_velikost   'velikost S
+                                workSheet.Cell("J" & CStr(cislo_radku_obrazky)).Value = 0
+                            Case "2"
+                                workSheet.Cell("K" & CStr(cislo_radku)).Value = jmeno_velikost   'velikost M
+                                workSheet.Cell("K" & CStr(cislo_radku_obrazky)).Value = 0
+                            Case "3"
+                                workSheet.Cell("L" & CStr(cislo_radku)).Value = jmeno_velikost   'velikost L
+                                workSheet.Cell("L" & CStr(cislo_radku_obrazky)).Value = 0
+                            Case "4"
+                                workSheet.Cell("M" & CStr(cislo_radku)).Value = jmeno_velikost   'velikost XL
+                                workSheet.Cell("M" & CStr(cislo_radku_obrazky)).Value = 0
+                            Case "5"
+                                workSheet.Cell("N" & CStr(cislo_radku)).Value = jmeno_velikost   'velikost XXL
+                                workSheet.Cell("N" & CStr(cislo_radku_obrazky)).Value = 0
+                            Case "6"
+                                workSheet.Cell("O" & CStr(cislo_radku)).Value = jmeno_velikost   'velikost XXXL
+                                workSheet.Cell("O" & CStr(cislo_radku_obrazky)).Value = 0
+                            Case "7"
+                                workSheet.Cell("P" & CStr(cislo_radku)).Value = jmeno_velikost   'velikost XXXXL
+                                workSheet.Cell("P" & CStr(cislo_radku_obrazky)).Value = 0
+                            Case "8"
+                                workSheet.Cell("Q" & CStr(cislo_radku)).Value = jmeno_velikost   '1XL
+                                workSheet.Cell("Q" & CStr(cislo_radku_obrazky)).Value = 0
+                            Case "9"
+                                workSheet.Cell("R" & CStr(cislo_radku)).Value = jmeno_velikost   '2XL
+                                workSheet.Cell("R" & CStr(cislo_radku_obrazky)).Value = 0
+                            Case "A"
+                                workSheet.Cell("S" & CStr(cislo_radku)).Value = jmeno_velikost   '5XL
+                                workSheet.Cell("S" & CStr(cislo_radku_obrazky)).Value = 0
+                            Case "."
+                                workSheet.Cell("T" & CStr(cislo_radku)).Value = jmeno_velikost    'velikost S-XL
+                                workSheet.Cell("T" & CStr(cislo_radku_obrazky)).Value = 0
+                        End Select
+                    End If
+                Next radek
+                ' Totals go one row below the last data row. With data rows 3, 5 and 7, V8 gets
+                ' =SUM(V3:V7). Header rows in between hold nothing in V or W.
+                bunkaA = workSheet.Cell("V" & CStr(cislo_radku_obrazky + 1))
+                bunkaA.FormulaA1 = "=SUM(V3:V" & CStr(cislo_radku_obrazky) & ")"
+                bunkaA = workSheet.Cell("W" & CStr(cislo_radku_obrazky + 1))
+                bunkaA.FormulaA1 = "=SUM(W3:W" & CStr(cislo_radku_obrazky) & ")"
+                workSheet.Style.Font.FontSize = 10
+                workSheet.Style.Font.FontName = "Arial"
+                workSheet.Style.Alignment.Vertical = XLAlignmentVerticalValues.Center   'zmeny centrovat vsechny texty ve workSheet
 
-            workbook.Save()
+                workbook.Save()
+            End Using
             Return True
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "fceVytvoritXLSX_Offer")

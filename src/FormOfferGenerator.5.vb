@@ -77,9 +77,8 @@ Partial Public Class FormOfferGenerator
                 For Each s As String In FileIO.FileSystem.GetFiles(KorenovaSlozka & "\ICO", FileIO.SearchOption.SearchTopLevelOnly, popis01 & "*.jpg")
                     If Not s.Contains("medium") Then
 
-                        ' Taking part 2 of the full path only works while the folder path itself
-                        ' has no dash.
-                        popis12 = s.Split("-")(2)
+                        ' Part 2 of the file name, e.g. "02.jpg" of "ABC-123-02.jpg".
+                        popis12 = IO.Path.GetFileName(s).Split("-")(2)
                         ' Putting the sibling's name into the current URL yields its large link
                         ' and its "ico" thumbnail.
                         popis11 = obrazek.Replace(popis02, popis12)

@@ -107,9 +107,10 @@ Partial Public Class FormOfferGenerator
                     ' clipped.
                     If ToolStripStatusLabelOffer.Tag = "COMMISSION" Then
                         Obrazek = New Bitmap(50, 70)
-                        Dim objGraphics As Graphics = Graphics.FromImage(Obrazek)
-                        objGraphics.DrawImage(Updaterow.Cells(0).Value, 0, 0)
-                        objGraphics.DrawImage(LabelKomise.Image, 0, 55)
+                        Using objGraphics As Graphics = Graphics.FromImage(Obrazek)
+                            objGraphics.DrawImage(Updaterow.Cells(0).Value, 0, 0)
+                            objGraphics.DrawImage(LabelKomise.Image, 0, 55)
+                        End Using
                         Updaterow.Cells(0).Value = Obrazek
                     End If
                     DGSeznamVyber.Rows.Add(Updaterow)

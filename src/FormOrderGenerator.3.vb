@@ -71,23 +71,24 @@ Partial Public Class FormOrderGenerator
     Private Sub subZjistiSklad()
         Try
 
-            Dim Sklad As XLWorkbook = New XLWorkbook(SouborStockStatus)
-            Dim wsSklad As IXLWorksheet = Sklad.Worksheet(1)
-            Dim PocetKusu As Integer
-            Dim Hledany As String
-            Dim Vyhledano As IXLCells
+            Using Sklad As XLWorkbook = New XLWorkbook(SouborStockStatus)
+                Dim wsSklad As IXLWorksheet = Sklad.Worksheet(1)
+                Dim PocetKusu As Integer
+                Dim Hledany As String
+                Dim Vyhledano As IXLCells
 
-            For Each Radek As DataGridViewRow In DGDetail.Rows
-                ' Column 0 holds the EAN, and the first matching cell in sheet 1 gives the row
-                ' whose column E is the stock count.
-                Hledany = Radek.Cells(0).Value
-                Vyhledano = wsSklad.Search(Hledany, System.Globalization.CompareOptions.OrdinalIgnoreCase, False)
-                If Vyhledano.Count > 0 Then
-                    PocetKusu = CType(wsSklad.Cell("E" & Vyhledano(0).Address.RowNumber).Value, Integer)
-                    ' Counts above 50 show as ">50"; rows with no match keep the empty stock cell.
-                    Radek.Cells(4).Value = IIf(PocetKusu > 50, ">50", PocetKusu)
-                End If
-            Next
+                For Each Radek As DataGridViewRow In DGDetail.Rows
+                    ' Column 0 holds the EAN, and the first matching cell in sheet 1 gives the row
+                    ' whose column E is the stock count.
+                    Hledany = Radek.Cells(0).Value
+                    Vyhledano = wsSklad.Search(Hledany, System.Globalization.CompareOptions.OrdinalIgnoreCase, False)
+                    If Vyhledano.Count > 0 Then
+                        PocetKusu = CType(wsSklad.Cell("E" & Vyhledano(0).Address.RowNumber).Value, Integer)
+                        ' Counts above 50 show as ">50"; rows with no match keep the empty stock cell.
+                        Radek.Cells(4).Value = IIf(PocetKusu > 50, ">50", PocetKusu)
+                    End If
+                Next
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "subZjistiSklad")
         End Try
@@ -240,9 +241,10 @@ Partial Public Class FormOrderGenerator
                             ' 50x70 canvas with the product image at the origin and the
                             ' LabelKomise image at y = 55.
                             Obrazek = New Bitmap(50, 70)
-                            Dim gr = Graphics.FromImage(Obrazek)
-                            gr.DrawImage(Image.FromFile(IO.Path.GetFullPath(strCestaObrazku)), 0, 0)
-                            gr.DrawImage(LabelKomise.Image, 0, 55)
+                            Using gr = Graphics.FromImage(Obrazek), Nahled = Image.FromFile(IO.Path.GetFullPath(strCestaObrazku))
+                                gr.DrawImage(Nahled, 0, 0)
+                                gr.DrawImage(LabelKomise.Image, 0, 55)
+                            End Using
                         Else
                             Obrazek = Image.FromFile(IO.Path.GetFullPath(strCestaObrazku))
                         End If

@@ -28,75 +28,76 @@ Partial Public Class FormOrderGenerator
             Dim r As Integer
             Dim radek As Integer
 
-            Dim xlDoc As New ClosedXML.Excel.XLWorkbook(strSoubor)
-            Dim xlSheet As IXLWorksheet = xlDoc.Worksheets(0)
+            Using xlDoc As New ClosedXML.Excel.XLWorkbook(strSoubor)
+                Dim xlSheet As IXLWorksheet = xlDoc.Worksheets(0)
 
 
-            'NOTE
-            Dim strOptionalNote As String = TextBoxOptionalNote.Text
-            ' Only the KomiseANO and KomiseNE branches set this flag to True.
-            bolXLSXsouborObsahujeRadky = False
-            ' Starts at 1 and is incremented before each write, so the first exported line lands
-            ' in row 2 and row 1 of the template is left as copied.
-            radek = 1
-            ' The loop stops at Count - 2, so the last grid row is never exported.
-            For r = 0 To DGpolozky.Rows.Count - 2
+                'NOTE
+                Dim strOptionalNote As String = TextBoxOptionalNote.Text
+                ' Only the KomiseANO and KomiseNE branches set this flag to True.
+                bolXLSXsouborObsahujeRadky = False
+                ' Starts at 1 and is incremented before each write, so the first exported line lands
+                ' in row 2 and row 1 of the template is left as copied.
+                radek = 1
+                ' The loop stops at Count - 2, so the last grid row is never exported.
+                For r = 0 To DGpolozky.Rows.Count - 2
 
-                'KOMPLET export
-                'KOMISE-ANO export
-                'KOMISE-NE export
-                Select Case strKomise
-                    Case "KomiseANO"    'jen s ANO
-                        If DGpolozky.Rows(r).Cells(7).Value = "0" Then
+                    'KOMPLET export
+                    'KOMISE-ANO export
+                    'KOMISE-NE export
+                    Select Case strKomise
+                        Case "KomiseANO"    'jen s ANO
+                            If DGpolozky.Rows(r).Cells(7).Value = "0" Then
+                                radek += 1
+                                bolXLSXsouborObsahujeRadky = True
+                                xlSheet.Cell("A" & radek.ToString).Value = DGpolozky.Rows(r).Cells(1).Value
+                                xlSheet.Cell("A" & radek.ToString).Style.NumberFormat.Format = "000"
+
+                                xlSheet.Cell("B" & radek.ToString).Value = DGpolozky.Rows(r).Cells(5).Value
+                                xlSheet.Cell("B" & radek.ToString).Style.NumberFormat.Format = "0"
+
+                                ' The decimal comma becomes a dot and the cell receives text, for
+                                ' example "12,50" becomes "12.50".
+                                xlSheet.Cell("C" & radek.ToString).Value = Replace(DGpolozky.Rows(r).Cells(6).Value, ",", ".")
+                                xlSheet.Cell("C" & radek.ToString).Style.NumberFormat.Format = "#,##0.00"
+
+                                xlSheet.Cell("D" & radek.ToString).Value = LabelKlicOdb.Text
+                                xlSheet.Cell("E" & radek.ToString).Value = TextZprava & strOptionalNote
+
+                            End If
+
+                        Case "KomiseNE"     'bez ANO
+                            If DGpolozky.Rows(r).Cells(7).Value <> "0" Then
+                                radek += 1
+                                bolXLSXsouborObsahujeRadky = True
+                                xlSheet.Cell("A" & radek.ToString).Value = DGpolozky.Rows(r).Cells(1).Value
+                                xlSheet.Cell("A" & radek.ToString).Style.NumberFormat.Format = "000"
+                                xlSheet.Cell("B" & radek.ToString).Value = DGpolozky.Rows(r).Cells(5).Value
+                                xlSheet.Cell("B" & radek.ToString).Style.NumberFormat.Format = "0"
+
+                                xlSheet.Cell("C" & radek.ToString).Value = Replace(DGpolozky.Rows(r).Cells(6).Value, ",", ".")
+                                xlSheet.Cell("C" & radek.ToString).Style.NumberFormat.Format = "#,##0.00"
+
+                                xlSheet.Cell("D" & radek.ToString).Value = LabelKlicOdb.Text
+                                xlSheet.Cell("E" & radek.ToString).Value = TextZprava & strOptionalNote
+                            End If
+                        Case "Vsechno"      'bez ohledu na komisi
                             radek += 1
-                            bolXLSXsouborObsahujeRadky = True
+
                             xlSheet.Cell("A" & radek.ToString).Value = DGpolozky.Rows(r).Cells(1).Value
                             xlSheet.Cell("A" & radek.ToString).Style.NumberFormat.Format = "000"
-
                             xlSheet.Cell("B" & radek.ToString).Value = DGpolozky.Rows(r).Cells(5).Value
                             xlSheet.Cell("B" & radek.ToString).Style.NumberFormat.Format = "0"
 
-                            ' The decimal comma becomes a dot and the cell receives text, for
-                            ' example "12,50" becomes "12.50".
                             xlSheet.Cell("C" & radek.ToString).Value = Replace(DGpolozky.Rows(r).Cells(6).Value, ",", ".")
-                            xlSheet.Cell("C" & radek.ToString).Style.NumberFormat.Format = "#,##0.00"
 
                             xlSheet.Cell("D" & radek.ToString).Value = LabelKlicOdb.Text
                             xlSheet.Cell("E" & radek.ToString).Value = TextZprava & strOptionalNote
+                    End Select
+                Next
 
-                        End If
-
-                    Case "KomiseNE"     'bez ANO
-                        If DGpolozky.Rows(r).Cells(7).Value <> "0" Then
-                            radek += 1
-                            bolXLSXsouborObsahujeRadky = True
-                            xlSheet.Cell("A" & radek.ToString).Value = DGpolozky.Rows(r).Cells(1).Value
-                            xlSheet.Cell("A" & radek.ToString).Style.NumberFormat.Format = "000"
-                            xlSheet.Cell("B" & radek.ToString).Value = DGpolozky.Rows(r).Cells(5).Value
-                            xlSheet.Cell("B" & radek.ToString).Style.NumberFormat.Format = "0"
-
-                            xlSheet.Cell("C" & radek.ToString).Value = Replace(DGpolozky.Rows(r).Cells(6).Value, ",", ".")
-                            xlSheet.Cell("C" & radek.ToString).Style.NumberFormat.Format = "#,##0.00"
-
-                            xlSheet.Cell("D" & radek.ToString).Value = LabelKlicOdb.Text
-                            xlSheet.Cell("E" & radek.ToString).Value = TextZprava & strOptionalNote
-                        End If
-                    Case "Vsechno"      'bez ohledu na komisi
-                        radek += 1
-
-                        xlSheet.Cell("A" & radek.ToString).Value = DGpolozky.Rows(r).Cells(1).Value
-                        xlSheet.Cell("A" & radek.ToString).Style.NumberFormat.Format = "000"
-                        xlSheet.Cell("B" & radek.ToString).Value = DGpolozky.Rows(r).Cells(5).Value
-                        xlSheet.Cell("B" & radek.ToString).Style.NumberFormat.Format = "0"
-
-                        xlSheet.Cell("C" & radek.ToString).Value = Replace(DGpolozky.Rows(r).Cells(6).Value, ",", ".")
-
-                        xlSheet.Cell("D" & radek.ToString).Value = LabelKlicOdb.Text
-                        xlSheet.Cell("E" & radek.ToString).Value = TextZprava & strOptionalNote
-                End Select
-            Next
-
-            xlDoc.Save()
+                xlDoc.Save()
+            End Using
 
         Catch ex As Exception
             ' On failure the copied template may already exist at strSoubor without the order
@@ -160,14 +161,14 @@ Partial Public Class FormOrderGenerator
 
     ''' <summary>
     ''' Returns True at the first row whose column Kde equals Co exactly and stores that row in
-    ''' IndexRadku. IndexRadku is unchanged when nothing matches. An empty cell makes ToString
-    ''' throw, and the function then returns False.
+    ''' IndexRadku. IndexRadku is unchanged when nothing matches. An empty cell matches no value
+    ''' but "".
     ''' </summary>
     Private Function fceHledatVObjednavce(ByVal Co As String, ByVal Kde As Integer, ByVal DG As DataGridView) As Boolean
         Try
             i = 0
             For Each dgRadka As DataGridViewRow In DG.Rows
-                If DG.Rows(i).Cells(Kde).Value.ToString = Co Then
+                If CStr(DG.Rows(i).Cells(Kde).Value) = Co Then
                     IndexRadku = i
                     Return True
                 End If
@@ -376,9 +377,10 @@ Partial Public Class FormOrderGenerator
                         ' A 50x70 image holds the thumbnail at the top and the commission icon
                         ' from y = 55, leaving a 15 px band at the bottom.
                         Obrazek = New Bitmap(50, 70)
-                        Dim g As Graphics = Graphics.FromImage(Obrazek)
-                        g.DrawImage(drDest.Cells(0).Value, 0, 0)
-                        g.DrawImage(Me.LabelKomise.Image, 0, 55)
+                        Using g As Graphics = Graphics.FromImage(Obrazek)
+                            g.DrawImage(drDest.Cells(0).Value, 0, 0)
+                            g.DrawImage(Me.LabelKomise.Image, 0, 55)
+                        End Using
                         drDest.Cells(0).Value = Obrazek
                     End If
 

@@ -287,6 +287,8 @@ Partial Public Class FormOrderUpload
             ' for a -KOMISE, -FAKTURACE or -PREORDER file that was never written.
             If DropDownButtonTypObjednavky.Text = 0 Or (LabelKomise.Visible And CheckBoxRozkladKomiseFakturace.Checked = True) Then  'objednavka nebo PREORDER rozklad Komise a Fakturace
                 If LabelKomise.Visible Then
+                    ' With neither file chosen nothing is sent, and the order stays here.
+                    If Not CheckBoxOdeslatKomisi.Checked And Not CheckBoxOdeslatFakturaci.Checked Then Exit Sub
                     'Odeslat Komisní objednávku
                     If CheckBoxOdeslatKomisi.Checked Then
                         If intPocetKOMISE > 0 Then

@@ -271,7 +271,8 @@ Partial Public Class FormOrderUpload
             For intCounter = intStartRow To DGdokumenty.Rows.Count - 1
                 With DGdokumenty.Rows(intCounter)
                     strRAIL_EAN = Trim(.Cells.Item(ComboBoxEAN.Text).Value)
-                    If strRAIL_EAN = "" Then GoTo NeplatnaPolozka
+                    ' A row without a key has no search result of its own.
+                    If strRAIL_EAN = "" Then results = Nothing : GoTo NeplatnaPolozka
                     ' The pieces cell must still hold a plain number, because the implicit
                     ' conversion throws on text. That includes cells already marked by an earlier
                     ' run, and the Catch then disables both buttons.
@@ -329,7 +330,7 @@ KontrolaMnozstvi:
                     End If
 
 BezKontrolyDostupnosti:
-                    If Not CheckBoxCheckAvailability.Checked Then
+                    If Not CheckBoxCheckAvailability.Checked And Not CStr(.Cells(ComboBoxPIECES.Text).Value).Contains("INVALID") Then
                         .Cells.Item(ComboBoxPIECES.Text).Value = CStr(.Cells(ComboBoxPIECES.Text).Value) & " - OK"
                         .DefaultCellStyle.BackColor = Color.LightGoldenrodYellow
                     End If
@@ -347,7 +348,7 @@ BezKontrolyDostupnosti:
                             DGdokumentyNEKOMISE.Rows.Add(KopieRadkuDatagridu(DGdokumenty.Rows(0)))
                         End If
 
-                        If (results(0)) Is Nothing Then
+                        If results Is Nothing OrElse results(0) Is Nothing Then
                             booKomise = 0
                         Else
                             ' Column G of the matched stock row decides the split. A value of 1

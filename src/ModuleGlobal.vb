@@ -215,7 +215,9 @@ Konec:
             Dim FileInfo As FileInformation = File.OpenBinaryDirect(SharepointContext, strServerRelativeURL)
             Dim localStream As System.IO.Stream = System.IO.File.Create(strStazenySoubor)
             Using (localStream)
-                FileInfo.Stream.CopyTo(localStream)
+                Using (FileInfo.Stream)
+                    FileInfo.Stream.CopyTo(localStream)
+                End Using
             End Using
             localStream.Close()
         Catch ex As Exception
