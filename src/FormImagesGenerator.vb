@@ -162,7 +162,7 @@ Public Class FormImagesGenerator
 
     End Sub
 
-    Private Sub ButtonExportAll_Click_1(sender As Object, e As EventArgs) Handles ButtonExportAll.Click
+    Private Sub ButtonExportAll_Click(sender As Object, e As EventArgs) Handles ButtonExportAll.Click
         subExportujPolozky(False)
     End Sub
 

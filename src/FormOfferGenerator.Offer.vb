@@ -249,7 +249,7 @@ Partial Public Class FormOfferGenerator
                 ' Tag.
                 DropDownButtonSklad.Text = "001"
                 FormVyber.RadioButton1.Checked = True
-                subVyberSkladNBeboTypObjednavky(Nothing, "ORDER", Name)
+                subVyberSkladNeboTypObjednavky(Nothing, "ORDER", Name)
             End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "subNacistINI")

@@ -220,27 +220,27 @@ Partial Public Class FormOfferGenerator
         End Try
     End Sub
 
-    Private Sub Tl1_Click(sender As Object, e As EventArgs) Handles tlCATEGORY.Click
+    Private Sub TlCATEGORY_Click(sender As Object, e As EventArgs) Handles tlCATEGORY.Click
         Me.PanelCategory.BringToFront()
         Call subNastavitTlacitkaFiltru(1)
     End Sub
 
-    Private Sub Tl2_Click(sender As Object, e As EventArgs) Handles tlSEASON.Click
+    Private Sub TlSEASON_Click(sender As Object, e As EventArgs) Handles tlSEASON.Click
         Me.PanelSeason.BringToFront()
         Call subNastavitTlacitkaFiltru(2)
     End Sub
 
-    Private Sub Tl3_Click(sender As Object, e As EventArgs) Handles tlMODEL.Click
+    Private Sub TlMODEL_Click(sender As Object, e As EventArgs) Handles tlMODEL.Click
         Me.PanelStyle.BringToFront()
         Call subNastavitTlacitkaFiltru(3)
     End Sub
 
-    Private Sub Tl4_Click(sender As Object, e As EventArgs) Handles tlOFFER.Click
+    Private Sub TlOFFER_Click(sender As Object, e As EventArgs) Handles tlOFFER.Click
         Me.PanelPromo.BringToFront()
         Call subNastavitTlacitkaFiltru(4)
     End Sub
 
-    Private Sub Tl5_Click(sender As Object, e As EventArgs) Handles tlSALE.Click
+    Private Sub TlSALE_Click(sender As Object, e As EventArgs) Handles tlSALE.Click
         Me.PanelSale.BringToFront()
         Call subNastavitTlacitkaFiltru(5)
     End Sub
@@ -344,7 +344,7 @@ Partial Public Class FormOfferGenerator
         End Select
     End Sub
 
-    Private Sub TlOrerHistory_Click(sender As Object, e As EventArgs) Handles tlOfferHistory.Click
+    Private Sub TlOfferHistory_Click(sender As Object, e As EventArgs) Handles tlOfferHistory.Click
         On Error Resume Next
         ' Errors are ignored, so a missing OFFERS folder opens nothing and shows no message.
         Process.Start("file:///" & KorenovaSlozka & "/OFFERS")

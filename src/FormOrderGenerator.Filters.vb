@@ -148,7 +148,7 @@ Partial Public Class FormOrderGenerator
                 ' to Tag.
                 DropDownButtonSklad.Text = "001"
                 FormVyber.RadioButton1.Checked = True
-                subVyberSkladNBeboTypObjednavky(Nothing, "ORDER", Name)
+                subVyberSkladNeboTypObjednavky(Nothing, "ORDER", Name)
 
             End Using
 
@@ -445,7 +445,7 @@ Partial Public Class FormOrderGenerator
         Application.DoEvents()
     End Sub
 
-    Private Sub Tl1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlCATEGORY.Click
+    Private Sub TlCATEGORY_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlCATEGORY.Click
         PanelCategory.BringToFront()
         subNastavitTlacitkaFiltru(1)
 

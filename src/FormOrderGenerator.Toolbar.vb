@@ -3,19 +3,19 @@ Imports System.IO
 Partial Public Class FormOrderGenerator
     Inherits System.Windows.Forms.Form
 
-    Private Sub Tl2_Click(sender As Object, e As EventArgs) Handles tlSEASON.Click
+    Private Sub TlSEASON_Click(sender As Object, e As EventArgs) Handles tlSEASON.Click
         PanelSeason.BringToFront()
         subNastavitTlacitkaFiltru(2)
     End Sub
-    Private Sub Tl3_Click(sender As Object, e As EventArgs) Handles tlMODEL.Click
+    Private Sub TlMODEL_Click(sender As Object, e As EventArgs) Handles tlMODEL.Click
         PanelStyle.BringToFront()
         subNastavitTlacitkaFiltru(3)
     End Sub
-    Private Sub Tl4_Click(sender As Object, e As EventArgs) Handles tlOFFER.Click
+    Private Sub TlOFFER_Click(sender As Object, e As EventArgs) Handles tlOFFER.Click
         PanelPromo.BringToFront()
         subNastavitTlacitkaFiltru(4)
     End Sub
-    Private Sub Tl5_Click(sender As Object, e As EventArgs) Handles tlSALE.Click
+    Private Sub TlSALE_Click(sender As Object, e As EventArgs) Handles tlSALE.Click
         PanelSale.BringToFront()
         subNastavitTlacitkaFiltru(5)
     End Sub
@@ -153,7 +153,7 @@ Partial Public Class FormOrderGenerator
         Application.DoEvents()
     End Sub
 
-    Private Sub TlOrerHistory_Click(sender As Object, e As EventArgs) Handles tlOrderHistory.Click
+    Private Sub TlOrderHistory_Click(sender As Object, e As EventArgs) Handles tlOrderHistory.Click
         On Error Resume Next
         ' Opens the HISTORY folder under KorenovaSlozka in the shell. Failures are ignored.
         Process.Start("file:///" & KorenovaSlozka & "/HISTORY")

@@ -6,7 +6,7 @@ Imports System.Security
 Partial Public Class FormOrderUpload
     Inherits System.Windows.Forms.Form
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FormOrderUpload_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
 
             Me.Soubory.ListViewItemSorter = lvwColumnSorter
@@ -107,7 +107,7 @@ Partial Public Class FormOrderUpload
                 If bolDealerVerze Then
                     ' Dealer version chooses stock and order type only after the customer data has
                     ' been read.
-                    subVyberSkladNBeboTypObjednavky(Nothing, "ORDER", Me.Name)
+                    subVyberSkladNeboTypObjednavky(Nothing, "ORDER", Me.Name)
                 End If
 
             End If
@@ -121,7 +121,7 @@ Partial Public Class FormOrderUpload
 
     End Sub
 
-    Private Sub Form1_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
+    Private Sub FormOrderUpload_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
 
         ' Settings are saved only while the button Tag is "order", the same guard used in
         ' validation.

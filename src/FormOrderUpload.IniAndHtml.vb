@@ -74,7 +74,7 @@ Partial Public Class FormOrderUpload
                         If DropDownButtonSklad.Text = "..." Then DropDownButtonSklad.Text = strVyberSkladu
                         DropDownButtonSklad.DropDownItems.Add(strVyberSkladu)
                     Next
-                    subVyberSkladNBeboTypObjednavky(strOddelovac, "STOCK", Name)
+                    subVyberSkladNeboTypObjednavky(strOddelovac, "STOCK", Name)
                 End If
 
                 If InStr(DropDownButtonTypObjednavky.Tag, ",") = 0 Then
@@ -85,7 +85,7 @@ Partial Public Class FormOrderUpload
                         If DropDownButtonTypObjednavky.Text = "..." Then DropDownButtonTypObjednavky.Text = strVyberSkladu
                         DropDownButtonTypObjednavky.DropDownItems.Add(strVyberSkladu)
                     Next
-                    subVyberSkladNBeboTypObjednavky(strOddelovac, "ORDER", Name)
+                    subVyberSkladNeboTypObjednavky(strOddelovac, "ORDER", Name)
                 End If
 
                 strPrvniRadek = objReader.ReadLine

@@ -15,7 +15,7 @@ Public Class FormUvod
             LabelVerze.Tag = LabelVerze.Text
 
             'nastavení jazyka, přihlášleného uživatele a lienc pro danou verzi
-            subZjisttiUzivateleAJazyk()
+            subZjistitUzivateleAJazyk()
 
             If strJazykovaVerze = "CZ" Or strJazykovaVerze = "SK" Then
                 PrelozitDoCZ = True
@@ -62,7 +62,7 @@ Public Class FormUvod
 
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles ButtonOrderUpload.Click
+    Private Sub ButtonOrderUpload_Click(sender As Object, e As EventArgs) Handles ButtonOrderUpload.Click
         Try
             Me.Hide()
             strVybranaAplikace = "OrderUpload"
@@ -77,7 +77,7 @@ Public Class FormUvod
     End Sub
 
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles ButtonB2Bplatform.Click
+    Private Sub ButtonB2Bplatform_Click(sender As Object, e As EventArgs) Handles ButtonB2Bplatform.Click
         Try
             Me.Hide()
             strVybranaAplikace = "OrderGenerator"
@@ -98,7 +98,7 @@ Public Class FormUvod
         End Try
     End Sub
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles ButtonDownloadImages.Click
+    Private Sub ButtonDownloadImages_Click(sender As Object, e As EventArgs) Handles ButtonDownloadImages.Click
         Try
             Me.Hide()
             strVybranaAplikace = "ImagesGenerator"
@@ -109,7 +109,7 @@ Public Class FormUvod
         End Try
     End Sub
 
-    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles ButtonOfferGenerator.Click
+    Private Sub ButtonOfferGenerator_Click(sender As Object, e As EventArgs) Handles ButtonOfferGenerator.Click
         Try
             Me.Hide()
             strVybranaAplikace = "OfferGenerator"
@@ -142,8 +142,8 @@ Public Class FormUvod
                 'přesun
                 FileCopy(zdrojINI, KorenovaSlozka & "\SeltaLio.ini")
                 Application.DoEvents()
-                'načíst hodnoty přes subZjisttiUzivateleAJazyk
-                subZjisttiUzivateleAJazyk()
+                'načíst hodnoty přes subZjistitUzivateleAJazyk
+                subZjistitUzivateleAJazyk()
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "ButtonUpdateINI_Click")
@@ -184,7 +184,7 @@ Public Class FormUvod
 
     End Sub
 
-    Private Sub subZjisttiUzivateleAJazyk()
+    Private Sub subZjistitUzivateleAJazyk()
 
         Dim strJmeno As String
         Dim strHeslo As String

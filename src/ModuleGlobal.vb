@@ -271,7 +271,7 @@ Konec:
             MsgBox(ex.Message, vbCritical + vbOKOnly, "subUploadSoubor to Sharepoint")
         End Try
     End Sub
-    Public Sub subVyberSkladNBeboTypObjednavky(strHodnoty() As String, strCo As String, strJmenoFormu As String)
+    Public Sub subVyberSkladNeboTypObjednavky(strHodnoty() As String, strCo As String, strJmenoFormu As String)
         Dim strNadpis As String
         Try
             Dim strKomise As String = If(PrelozitDoCZ, " - Komise", " - Commission Stock")
