@@ -80,7 +80,7 @@ Public Class FormDealer
                 Dim DefTemplateName As String
                 ' 7 is the No result of MsgBox.
                 If MsgBox(If(PrelozitDoCZ = True, "Není vybrána šablona pro objednávku.", "No order-template selected.") & vbCrLf &
-                          If(PrelozitDoCZ = True, "Pokračovat s výchozí šablonou?", "Continue with default template?"), MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Information") = 7 Then Exit Sub
+                          If(PrelozitDoCZ = True, "Pokračovat s výchozí šablonou?", "Continue with default template?"), MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Information") = MsgBoxResult.No Then Exit Sub
                 DefTemplateName = strDealerKlicPartnera & "@" & strDealerJmeno & "@" & "DEFAULT.ini"
                 ComboBoxSablony.Text = DefTemplateName
                 Using outputFile As New StreamWriter(KorenovaSlozka & "\INI\" & DefTemplateName, False)
@@ -453,7 +453,7 @@ Public Class FormDealer
             Dim strPassword As String = My.Settings.HesloDealerFLOAT
 
             Dim secureString As New SecureString()
-            For Each c As Char In strPassword.ToCharArray()
+            For Each c As Char In strPassword
                 secureString.AppendChar(c)
             Next
 

@@ -71,17 +71,17 @@ Public Class FormNovyZakaznik
     End Sub
     Private Sub subZjistitObsahSeznamuByznysKONTAKTY()
         Try
-            Dim CurrentUSER As String = My.Settings.JmenoPartnerFLOAT
-            Dim PassW0rd As String = My.Settings.HesloPartnerFLOAT
+            Dim strUserName As String = My.Settings.JmenoPartnerFLOAT
+            Dim strPassword As String = My.Settings.HesloPartnerFLOAT
             Dim SecurePassword As New SecureString
-            For Each c In PassW0rd.ToCharArray()
+            For Each c In strPassword
                 SecurePassword.AppendChar(c)
             Next
             ' This setting is process-wide, so every later connection in the application uses TLS
             ' 1.2. It must be set before the first request below.
             Net.ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Tls12
             Using OnlineContext As New Microsoft.SharePoint.Client.ClientContext("https://tenant.sharepoint.example/sites/FLOAT")
-                OnlineContext.Credentials = New Microsoft.SharePoint.Client.SharePointOnlineCredentials(CurrentUSER, SecurePassword)
+                OnlineContext.Credentials = New Microsoft.SharePoint.Client.SharePointOnlineCredentials(strUserName, SecurePassword)
                 Dim WebOnline As Microsoft.SharePoint.Client.Web = OnlineContext.Web
                 OnlineContext.Load(WebOnline)
                 OnlineContext.ExecuteQuery()

@@ -261,7 +261,7 @@ Partial Public Class FormOfferGenerator
             For i = 0 To strPoleSezony.Length - 1
                 TextNode = Trim(strPoleSezony(i))
                 For Each tn As TreeNode In ctlTreeView.Nodes
-                    bFound = CBool(IIf(tn.Text = TextNode, True, False))
+                    bFound = IIf(tn.Text = TextNode, True, False)
                     If bFound = True Then Exit For
                 Next
                 If bFound = True Then Continue For

@@ -46,14 +46,14 @@ Partial Public Class FormOfferGenerator
                     ' cell 8, while the other filters need an exact match. The calls are
                     ' late-bound, so a cell holding Nothing throws. The Catch then reports it, and
                     ' DGSeznamVyber keeps only the rows added before that point.
-                    A = CBool(IIf(RaF.Cells(12).Value.StartsWith(strCategory), True, False))
+                    A = IIf(RaF.Cells(12).Value.StartsWith(strCategory), True, False)
                 End If
 
                 ' pak otestujeme sezonu
                 If strSeason = All_Vse Then
                     B = True
                 Else
-                    B = CBool(IIf(RaF.Cells(8).Value.Contains(strSeason), True, False))
+                    B = IIf(RaF.Cells(8).Value.Contains(strSeason), True, False)
                 End If
 
                 ' pak otestujeme NABIDKU
@@ -70,11 +70,11 @@ Partial Public Class FormOfferGenerator
                         ElseIf strOffer = "BASIC@STANDARD" Then
                             C = If(RaF.Cells(9).Value = "BASIC@STANDARD" And RaF.Cells(13).Value = False, True, False)
                         Else
-                            C = CBool(IIf(RaF.Cells(9).Value = strOffer, True, False))
+                            C = IIf(RaF.Cells(9).Value = strOffer, True, False)
                         End If
                     Else
 
-                        C = CBool(IIf(RaF.Cells(9).Value = strOffer, True, False))
+                        C = IIf(RaF.Cells(9).Value = strOffer, True, False)
                     End If
 
                 End If
@@ -83,14 +83,14 @@ Partial Public Class FormOfferGenerator
                 If strStyle = All_Vse Then
                     D = True
                 Else
-                    D = CBool(IIf(RaF.Cells(1).Value = strStyle, True, False))
+                    D = IIf(RaF.Cells(1).Value = strStyle, True, False)
                 End If
 
                 ' pak SALE
                 If strSale = All_Vse Then
                     E = True
                 Else
-                    E = CBool(IIf(RaF.Cells(10).Value = strSale, True, False))
+                    E = IIf(RaF.Cells(10).Value = strSale, True, False)
                 End If
 
                 If A = True And B = True And C = True And D = True And E = True Then
@@ -132,16 +132,16 @@ Partial Public Class FormOfferGenerator
             End If
 
             ToolStripStatusLabelFilter1.Text = If(PrelozitDoCZ, "KATEGORIE: ", "CATEGORY: ") & strCategory
-            ToolStripStatusLabelFilter1.Visible = CBool(IIf(strCategory = All_Vse, False, True))
+            ToolStripStatusLabelFilter1.Visible = IIf(strCategory = All_Vse, False, True)
             ToolStripStatusLabelFilter2.Text = If(PrelozitDoCZ, "SEZÓNA: ", "SEASON: ") & strSeason
-            ToolStripStatusLabelFilter2.Visible = CBool(IIf(strSeason = All_Vse, False, True))
+            ToolStripStatusLabelFilter2.Visible = IIf(strSeason = All_Vse, False, True)
             ' Both branches give "-", so this label reads the same in either language.
             ToolStripStatusLabelFilter3.Text = If(PrelozitDoCZ, "-", "-") & ToolStripStatusLabelOffer.Text
-            ToolStripStatusLabelFilter3.Visible = CBool(IIf(strOffer = All_Vse, False, True))
+            ToolStripStatusLabelFilter3.Visible = IIf(strOffer = All_Vse, False, True)
             ToolStripStatusLabelFilter4.Text = If(PrelozitDoCZ, "STYL: ", "STYLE: ") & strStyle
-            ToolStripStatusLabelFilter4.Visible = CBool(IIf(strStyle = All_Vse, False, True))
+            ToolStripStatusLabelFilter4.Visible = IIf(strStyle = All_Vse, False, True)
             ToolStripStatusLabelFilter5.Text = If(PrelozitDoCZ, "SLEVA: ", "SALE: ") & strSale
-            ToolStripStatusLabelFilter5.Visible = CBool(IIf(strSale = All_Vse, False, True))
+            ToolStripStatusLabelFilter5.Visible = IIf(strSale = All_Vse, False, True)
 
             ' Switches to the catalogue view so the new result is on screen.
             tl6.PerformClick()

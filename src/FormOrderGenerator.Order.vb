@@ -189,11 +189,11 @@ Partial Public Class FormOrderGenerator
             Next
             ' For example, "ORDER (10% OFF): 1234.50 " followed by tl8.Tag when the discount label
             ' is visible.
-            tl8.Text = CType(If(PrelozitDoCZ = True, "OBJEDNÁVKA", "ORDER") & If(LabelSleva.Visible, " (" & LabelSleva.Tag & "% OFF): ", ": ") & SumaVse.ToString("F2") & " " & tl8.Tag, String)
+            tl8.Text = If(PrelozitDoCZ = True, "OBJEDNÁVKA", "ORDER") & If(LabelSleva.Visible, " (" & LabelSleva.Tag & "% OFF): ", ": ") & SumaVse.ToString("F2") & " " & tl8.Tag
             tl8.ForeColor = Color.Green
             ' Total row: column 6 holds the label and column 7 the sum. Its tag is never set, so
             ' it is saved with an empty image path.
-            RadekDataGridu = New String() {Nothing, "=", "=", "=", "=", "=", CType(If(PrelozitDoCZ = True, "Celkem:", "Total:"), String), SumaVse.ToString("F2")}
+            RadekDataGridu = New String() {Nothing, "=", "=", "=", "=", "=", If(PrelozitDoCZ = True, "Celkem:", "Total:"), SumaVse.ToString("F2")}
             IndexRadku = DGpolozky.Rows.Add(RadekDataGridu)
             DGpolozky.Rows.Item(IndexRadku).Cells(0).Value = Icon.ToBitmap()
             subZformatovatRadekGridu(IndexRadku)
@@ -260,7 +260,7 @@ Partial Public Class FormOrderGenerator
             subSecistCenu()
 
             If LabelSleva.Visible Then
-                LabelOrder.Text = CType(If(PrelozitDoCZ = True, "Výsledná objednávka - sleva ", "Final Order - Discount ") & LabelSleva.Tag & "%", String)
+                LabelOrder.Text = If(PrelozitDoCZ = True, "Výsledná objednávka - sleva ", "Final Order - Discount ") & LabelSleva.Tag & "%"
                 LabelOrder.BackColor = Color.Gold
                 LabelOrder.ForeColor = Color.Black
             Else

@@ -76,7 +76,7 @@ Partial Public Class FormOrderUpload
                 Dim strUserName As String = My.Settings.JmenoFLOAT
                 Dim strPassword As String = My.Settings.HesloFLOAT
                 Dim secureStr As New SecureString
-                For Each c As Char In strPassword.ToCharArray()
+                For Each c As Char In strPassword
                     secureStr.AppendChar(c)
                 Next
                 ' Set before the client context sends anything, because ServicePointManager
@@ -90,12 +90,12 @@ Partial Public Class FormOrderUpload
                 spocontext.Load(SPOWEB)
                 spocontext.ExecuteQuery()
 
-                Dim spolistZVRATKY As List = SPOWEB.Lists.GetByTitle("KONTAKTY")
+                Dim spolistKONTAKTY As List = SPOWEB.Lists.GetByTitle("KONTAKTY")
 
                 ' CInt makes only a number enter the CAML XML. A non-numeric customer key throws
                 ' here and ends loading through the Catch.
                 ListCamlQuery.ViewXml = "<View><Query><Where><Eq><FieldRef Name='KLIC_ODB' /><Value Type='Number'>" & CInt(LabelKlicOdb.Text) & "</Value></Eq></Where></Query></View>"
-                PolozkySeznamu = spolistZVRATKY.GetItems(ListCamlQuery)
+                PolozkySeznamu = spolistKONTAKTY.GetItems(ListCamlQuery)
                 spocontext.Load(PolozkySeznamu)
                 spocontext.ExecuteQuery()
 

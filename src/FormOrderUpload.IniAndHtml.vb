@@ -196,14 +196,14 @@ Partial Public Class FormOrderUpload
     '///////////////////////////////////////////////////////////////////////////////////////// 
     Private Sub subZobrazitObsahSlozky(strCesta As String)
         Try
-            Dim warninfokomodelid As New DirectoryInfo(strCesta)
+            Dim DIslozka As New DirectoryInfo(strCesta)
             Dim FIfiles As FileInfo()
 
             LabelvybranaSlozka.Text = strCesta
             ' The Tag keeps the shown folder so that subUlozitINI saves it as the "slozka:" line.
             Soubory.Tag = strCesta
             Soubory.Items.Clear()
-            FIfiles = warninfokomodelid.GetFiles()
+            FIfiles = DIslozka.GetFiles()
 
             For Each xCesta In FIfiles
                 ' LCase makes the extension match case-insensitive, so ".XLSX" is listed too.
