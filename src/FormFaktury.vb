@@ -79,7 +79,7 @@ Public Class FormFaktury
     Private Sub DateTimePickerChange(sender As Object, e As EventArgs)
         ' The cell holds the short-date text of the current culture; saving parses it, or the
         ' dd.MM.yyyy text that the grid is loaded with.
-        DGInvoices.CurrentCell.Value = DateTimePicker1.Text.ToString()
+        DGInvoices.CurrentCell.Value = DateTimePicker1.Text
     End Sub
     Private Sub DateTimePickerClose(sender As Object, e As EventArgs)
         ' The date picked is written even when it is the one shown, which changes no text.
@@ -92,7 +92,7 @@ Public Class FormFaktury
         'vstup zadní řádky přečte z listu nezaplacené faktury
         'výstup načteny nezaplacene faktury a po splatnosti do DG
         'parametr KLIC_ODB a faktura po splatnosti
-        Dim strHledaneKody As String()
+        Dim strRadekFaktury As String()
         Dim spList As List
         Dim polozkyListu As ListItemCollection
         Dim polozkalistu As ListItem
@@ -130,8 +130,8 @@ Public Class FormFaktury
                 SharepointContext.ExecuteQuery()
                 ' The array order must match grid columns 0 to 6, since saving reads notes from
                 ' cell 5 and the date from cell 6.
-                strHledaneKody = {polozkalistu("currency"), CDec(polozkalistu("Paid")).ToString("F2"), CDec(polozkalistu("Unpaid")).ToString("F2"), polozkalistu("After_due_date"), polozkalistu("Invoice_No"), stringValuesNotes("notes"), Format(polozkalistu("Will_be_Paid_DATE"), "dd.MM.yyyy")}
-                row = DGInvoices.Rows(DGInvoices.Rows.Add(strHledaneKody))
+                strRadekFaktury = {polozkalistu("currency"), CDec(polozkalistu("Paid")).ToString("F2"), CDec(polozkalistu("Unpaid")).ToString("F2"), polozkalistu("After_due_date"), polozkalistu("Invoice_No"), stringValuesNotes("notes"), Format(polozkalistu("Will_be_Paid_DATE"), "dd.MM.yyyy")}
+                row = DGInvoices.Rows(DGInvoices.Rows.Add(strRadekFaktury))
                 ' Every row's after-due-date cell is coloured red, whatever its value.
                 row.Cells(3).Style.ForeColor = Color.Red
                 ' The item Id is kept on the row so saving can find the same list item.

@@ -496,7 +496,7 @@ Public Class FormImagesGenerator
     Private Function fceStahnoutArchiv(URLzdroje As String, strCisloSortimentu As String, strSlozkaObrazku As String) As String
         Try
             Dim strCestaCilova As String
-            Dim JmenoCSVsoubor As String
+            Dim RadekCSV As String
             Dim strCestaZip As String = strSlozkaObrazku & "\" & strCisloSortimentu & ".zip"
             ' Only a lowercase ".png" in the URL is replaced.
             URLzdroje = URLzdroje.Replace(".png", ".jpg")
@@ -548,11 +548,11 @@ Public Class FormImagesGenerator
                     ' "C:\SeltaLio\IMAGES\AB-12\AB-12_1.jpg" becomes
                     ' "TRUE,IMAGES\AB-12\AB-12_1.jpg,AB-12_1,1,AB-12". Any other root stays
                     ' absolute.
-                    JmenoCSVsoubor = If(i = 1, "TRUE,", "FALSE,") & strCestaCilova.Replace("C:\SeltaLio\", "") & ".jpg," & strCisloSortimentu & "_" & i & "," & i & "," & strCisloSortimentu
-                    CSVsoubor.WriteLine(JmenoCSVsoubor)
+                    RadekCSV = If(i = 1, "TRUE,", "FALSE,") & strCestaCilova.Replace("C:\SeltaLio\", "") & ".jpg," & strCisloSortimentu & "_" & i & "," & i & "," & strCisloSortimentu
+                    CSVsoubor.WriteLine(RadekCSV)
                     ' The same row goes into the shared export.csv, so subExportujPolozky must
                     ' open CSVsouborExport before calling this function.
-                    CSVsouborExport.WriteLine(JmenoCSVsoubor)
+                    CSVsouborExport.WriteLine(RadekCSV)
                 Next
             End Using
 

@@ -17,7 +17,7 @@ Partial Public Class FormOfferGenerator
 
 
             Dim listCollections As Microsoft.SharePoint.Client.ListItemCollection
-            Dim curent_item As Microsoft.SharePoint.Client.ListItem
+            Dim current_item As Microsoft.SharePoint.Client.ListItem
             Dim oList As Microsoft.SharePoint.Client.List
 
             Dim query As New CamlQuery()
@@ -81,12 +81,12 @@ Partial Public Class FormOfferGenerator
             Dim sCategory, sShortDesc As String
             Dim resultArrayItemy() As String
 
-            For Each curent_item In listCollections
+            For Each current_item In listCollections
 
-                strCestaObrazku = fceStahnoutObrazek(Trim(curent_item("Title")), "ico", strSlozkaObrazku)
+                strCestaObrazku = fceStahnoutObrazek(Trim(current_item("Title")), "ico", strSlozkaObrazku)
 
 
-                sSeznamSezon = Trim(curent_item("SEASON"))
+                sSeznamSezon = Trim(current_item("SEASON"))
                 ' SEASON is a comma-separated list. The codes become display names here and the
                 ' result is split on commas again for the season tree, e.g. "31,32" turns into the
                 ' summer and winter names.
@@ -95,31 +95,31 @@ Partial Public Class FormOfferGenerator
                 sSeznamSezon = sSeznamSezon.Replace("OutOfSeason", SezonaNeuvedena)
 
                 ' Equal basic and promo CZ buying prices mean the item has no discount.
-                sSleva = IIf(curent_item("CZ_BUY_BASIC") = curent_item("CZ_BUY_PROMO"), SlevaNE, SlevaANO)
+                sSleva = IIf(current_item("CZ_BUY_BASIC") = current_item("CZ_BUY_PROMO"), SlevaNE, SlevaANO)
 
                 ' Anything other than exactly "NE", an empty value included, marks the item as on
                 ' commission.
-                bInKomisi = If(curent_item("COM") = "NE", False, True)
+                bInKomisi = If(current_item("COM") = "NE", False, True)
 
                 ' The price code also picks the text language: VOC and SVC use Czech, NVC German,
                 ' anything else English. Empty category levels are skipped, e.g. "Shoes", "Boots",
                 ' "" gives "Shoes/Boots".
                 Select Case LabelKodCeny.Text
                     Case "VOC", "SVC"
-                        sCategory = curent_item("Category1CZ")
-                        If curent_item("Category2CZ") <> "" Then sCategory &= "/" & curent_item("Category2CZ")
-                        If curent_item("Category3CZ") <> "" Then sCategory &= "/" & curent_item("Category3CZ")
-                        sShortDesc = curent_item("ShortDescCZ")
+                        sCategory = current_item("Category1CZ")
+                        If current_item("Category2CZ") <> "" Then sCategory &= "/" & current_item("Category2CZ")
+                        If current_item("Category3CZ") <> "" Then sCategory &= "/" & current_item("Category3CZ")
+                        sShortDesc = current_item("ShortDescCZ")
                     Case "NVC"
-                        sCategory = curent_item("Category1DE")
-                        If curent_item("Category2DE") <> "" Then sCategory &= "/" & curent_item("Category2DE")
-                        If curent_item("Category3DE") <> "" Then sCategory &= "/" & curent_item("Category3DE")
-                        sShortDesc = curent_item("ShortDescDE")
+                        sCategory = current_item("Category1DE")
+                        If current_item("Category2DE") <> "" Then sCategory &= "/" & current_item("Category2DE")
+                        If current_item("Category3DE") <> "" Then sCategory &= "/" & current_item("Category3DE")
+                        sShortDesc = current_item("ShortDescDE")
                     Case Else
-                        sCategory = curent_item("Category1EN")
-                        If curent_item("Category2EN") <> "" Then sCategory &= "/" & curent_item("Category2EN")
-                        If curent_item("Category3EN") <> "" Then sCategory &= "/" & curent_item("Category3EN")
-                        sShortDesc = curent_item("ShortDescEN")
+                        sCategory = current_item("Category1EN")
+                        If current_item("Category2EN") <> "" Then sCategory &= "/" & current_item("Category2EN")
+                        If current_item("Category3EN") <> "" Then sCategory &= "/" & current_item("Category3EN")
+                        sShortDesc = current_item("ShortDescEN")
                 End Select
 
 
@@ -128,36 +128,36 @@ Partial Public Class FormOfferGenerator
                 ' rows already added stay in the grid.
                 Select Case strKodCeny
                     Case "VOC"
-                        sVOC = CDec(curent_item("CZ_BUY_BASIC")).ToString("F2")
-                        sDiscount = CDec(curent_item("CZ_BUY_PROMO")).ToString("F2")
-                        sMOC = CDec(curent_item("CZ_RRP_BASIC_DPH")).ToString("F2")
+                        sVOC = CDec(current_item("CZ_BUY_BASIC")).ToString("F2")
+                        sDiscount = CDec(current_item("CZ_BUY_PROMO")).ToString("F2")
+                        sMOC = CDec(current_item("CZ_RRP_BASIC_DPH")).ToString("F2")
                     Case "SVC"
-                        sVOC = CDec(curent_item("SK_BUY_BASIC")).ToString("F2")
-                        sDiscount = CDec(curent_item("SK_BUY_PROMO")).ToString("F2")
-                        sMOC = CDec(curent_item("SK_RRP_BASIC_DPH")).ToString("F2")
+                        sVOC = CDec(current_item("SK_BUY_BASIC")).ToString("F2")
+                        sDiscount = CDec(current_item("SK_BUY_PROMO")).ToString("F2")
+                        sMOC = CDec(current_item("SK_RRP_BASIC_DPH")).ToString("F2")
                     Case Else
-                        sVOC = CDec(curent_item("DE_BUY_BASIC")).ToString("F2")
-                        sDiscount = CDec(curent_item("DE_BUY_PROMO")).ToString("F2")
-                        sMOC = CDec(curent_item("DE_RRP_BASIC_DPH")).ToString("F2")
+                        sVOC = CDec(current_item("DE_BUY_BASIC")).ToString("F2")
+                        sDiscount = CDec(current_item("DE_BUY_PROMO")).ToString("F2")
+                        sMOC = CDec(current_item("DE_RRP_BASIC_DPH")).ToString("F2")
                 End Select
 
 
                 ' Array positions must match the grid columns: cell 0 is left empty for the icon
                 ' set below, and cell 6 holds the promo buying price that gets coloured red.
-                resultArrayItemy = {Nothing, curent_item("STYLE"), curent_item("MODEL_NAME"), curent_item("Title"), strKodCeny, sVOC, sDiscount, sMOC, sSeznamSezon, ToolStripStatusLabelOffer.Text, sSleva, sShortDesc, sCategory, bInKomisi, curent_item("MATERIAL_DESC"), curent_item("MATERIAL_CODE")}
+                resultArrayItemy = {Nothing, current_item("STYLE"), current_item("MODEL_NAME"), current_item("Title"), strKodCeny, sVOC, sDiscount, sMOC, sSeznamSezon, ToolStripStatusLabelOffer.Text, sSleva, sShortDesc, sCategory, bInKomisi, current_item("MATERIAL_DESC"), current_item("MATERIAL_CODE")}
                 With DGSeznamKomplet.Rows(DGSeznamKomplet.Rows.Add(resultArrayItemy))
-                    .Tag = Trim(curent_item("Title"))
+                    .Tag = Trim(current_item("Title"))
                     ' Image.FromFile keeps the icon file open for as long as the image lives in
                     ' the cell.
                     .Cells(0).Value = System.Drawing.Image.FromFile(IO.Path.GetFullPath(strCestaObrazku))
                     .Cells(0).Tag = strCestaObrazku
 
-                    .Cells(6).Style.ForeColor = If(curent_item("CZ_BUY_BASIC") = curent_item("CZ_BUY_PROMO"), Color.Black, Color.Red)
+                    .Cells(6).Style.ForeColor = If(current_item("CZ_BUY_BASIC") = current_item("CZ_BUY_PROMO"), Color.Black, Color.Red)
                 End With
 
                 subZjistitKategorii(sCategory, TreeViewCategory)
                 subZjistitSezonu(sSeznamSezon.Split(","), TreeViewSeason)
-                subZjistitStyl(curent_item("STYLE"), curent_item("MODEL_NAME"), curent_item("Title"), TreeViewStyle)
+                subZjistitStyl(current_item("STYLE"), current_item("MODEL_NAME"), current_item("Title"), TreeViewStyle)
 
                 If TreeViewSale.Nodes.ContainsKey(sSleva) = False Then TreeViewSale.Nodes.Add(sSleva, sSleva, 4, 4)
 

@@ -83,7 +83,7 @@ Partial Public Class FormOrderGenerator
                     Hledany = Radek.Cells(0).Value
                     Vyhledano = wsSklad.Search(Hledany, System.Globalization.CompareOptions.OrdinalIgnoreCase, False)
                     If Vyhledano.Count > 0 Then
-                        PocetKusu = CType(wsSklad.Cell("E" & Vyhledano(0).Address.RowNumber).Value, Integer)
+                        PocetKusu = wsSklad.Cell("E" & Vyhledano(0).Address.RowNumber).Value
                         ' Counts above 50 show as ">50"; rows with no match keep the empty stock cell.
                         Radek.Cells(4).Value = IIf(PocetKusu > 50, ">50", PocetKusu)
                     End If

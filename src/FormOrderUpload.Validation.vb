@@ -6,10 +6,6 @@ Imports System.Globalization
 Partial Public Class FormOrderUpload
     Inherits System.Windows.Forms.Form
 
-#Region "Deklarace"
-
-#End Region
-
 #Region "Procedury a funkce"
     ''' <summary>
     ''' Writes one order file from the template, one row per item: item key, pieces, price or 0,
@@ -88,7 +84,7 @@ Partial Public Class FormOrderUpload
             Next
 
             Dim workbook = New XLWorkbook(strSoubor)
-            Dim worksheet = CType(workbook.Worksheets(0), IXLWorksheet)
+            Dim worksheet = workbook.Worksheets(0)
             ' Row 1 of the template stays as the header, so items start at row 2.
             intY = 1
             intZ = IIf(CheckBoxPrvniRadekZahlavi.Checked, 1, 0)
