@@ -516,11 +516,10 @@ Public Class FormDealer
                     ' partner list above. The CAML types DEALER_ID as Number in one list and Dealer_ID
                     ' as Text in the other.
                     oList_zakaznici = SharepointContext.Web.Lists.GetByTitle("B2B_unpaid_invoices")
-                    Dim Dotaz As String = "<View><Query><Where>" &
+                    CQdotaz.ViewXml = "<View><Query><Where>" &
                                "<Eq><FieldRef Name='Dealer_ID' /><Value Type='Text'>" + SecurityElement.Escape(strDealerID) + "</Value></Eq>" &
                                "</Where><OrderBy><FieldRef Name='Customer' Ascending='True' />" &
                                "</OrderBy></Query></View>"
-                    CQdotaz.ViewXml = Dotaz
                     PolozkySeznamu = oList_zakaznici.GetItems(CQdotaz)
 
                     SharepointContext.Load(PolozkySeznamu)
@@ -608,11 +607,10 @@ Public Class FormDealer
                 .Sort(.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
 
                 oList_zakaznici = SharepointContext.Web.Lists.GetByTitle("B2B_unpaid_invoices")
-                Dim Dotaz As String = "<View><Query><Where>" &
+                CQdotaz.ViewXml = "<View><Query><Where>" &
                            "<Eq><FieldRef Name='Dealer_ID' /><Value Type='Text'>" + SecurityElement.Escape(strDealerID) + "</Value></Eq>" &
                            "</Where><OrderBy><FieldRef Name='Customer' Ascending='True' />" &
                            "</OrderBy></Query></View>"
-                CQdotaz.ViewXml = Dotaz
                 PolozkySeznamu = oList_zakaznici.GetItems(CQdotaz)
 
                 SharepointContext.Load(PolozkySeznamu)

@@ -3,8 +3,6 @@ Imports System.ComponentModel
 Partial Class FormOfferGenerator
     Inherits System.Windows.Forms.Form
 
-    'Required by the Windows Form Designer
-
     Dim CQdotaz As New Microsoft.SharePoint.Client.CamlQuery
     Dim All_Vse As String = "[all]"
     Dim SezonaNeuvedena As String = "[out of season]"

@@ -380,7 +380,6 @@ Partial Public Class FormOfferGenerator
     Private Function GridViewToHtmlTable(ListViewSeznam As DataGridView) As String
 
         Dim text As String
-        Dim D2 As String
 
         ' Create the HTML string
         Dim html As String = "<html xmlns=""http://www.w3.org/1999/xhtml"">" & vbNewLine

@@ -26,8 +26,6 @@ Partial Public Class FormOrderGenerator
         End Try
     End Sub
 
-    'Vyžadováno Návrhářem Windows Form
-
 #Region " --- globals quick forms --- "
     Dim CQdotaz As New CamlQuery
 

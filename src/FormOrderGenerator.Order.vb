@@ -74,14 +74,12 @@ Partial Public Class FormOrderGenerator
             Using Sklad As XLWorkbook = New XLWorkbook(SouborStockStatus)
                 Dim wsSklad As IXLWorksheet = Sklad.Worksheet(1)
                 Dim PocetKusu As Integer
-                Dim Hledany As String
                 Dim Vyhledano As IXLCells
 
                 For Each Radek As DataGridViewRow In DGDetail.Rows
                     ' Column 0 holds the EAN, and the first matching cell in sheet 1 gives the row
                     ' whose column E is the stock count.
-                    Hledany = Radek.Cells(0).Value
-                    Vyhledano = wsSklad.Search(Hledany, System.Globalization.CompareOptions.OrdinalIgnoreCase, False)
+                    Vyhledano = wsSklad.Search(Radek.Cells(0).Value, System.Globalization.CompareOptions.OrdinalIgnoreCase, False)
                     If Vyhledano.Count > 0 Then
                         PocetKusu = wsSklad.Cell("E" & Vyhledano(0).Address.RowNumber).Value
                         ' Counts above 50 show as ">50"; rows with no match keep the empty stock cell.
