@@ -577,7 +577,7 @@ Public Class FormImagesGenerator
                 IO.File.Delete(strOutputFile)
                 Application.DoEvents()
             End If
-            Dim contents = GridViewToHtmlTable(ListViewFilter, bolPouzeOznacene)
+            Dim contents = ListViewToHtmlTable(ListViewFilter, bolPouzeOznacene)
             If contents = "" Then Exit Sub
             My.Computer.FileSystem.WriteAllText(strOutputFile, contents, False)
             Application.DoEvents()
@@ -586,7 +586,7 @@ Public Class FormImagesGenerator
         End Try
     End Sub
 
-    Private Function GridViewToHtmlTable(ListViewSeznam As ListView, bolPouzeOznacene As Boolean) As String
+    Private Function ListViewToHtmlTable(ListViewSeznam As ListView, bolPouzeOznacene As Boolean) As String
         Dim pocet As Integer
         Dim shtml = "<html xmlns=""http://www.w3.org/1999/xhtml"">" & vbCrLf
         shtml &= "<head>" & vbCrLf
